@@ -1,0 +1,181 @@
+Imports System
+Imports System.Data.OleDb
+Imports System.Data.DataRow
+Imports System.Data.Odbc
+Imports Microsoft.VisualBasic
+Imports System.Math
+Imports System.Text
+Imports Microsoft.Win32
+
+Imports System.Threading.Thread
+Imports System.Drawing.Drawing2D
+Imports System.Drawing.Text
+Imports Microsoft.VisualBasic.FileIO.FileSystem
+Imports System.Net.Sockets
+Imports System.Convert
+
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Dim Syc() As String
+    Dim CutK() As String
+
+
+    Private Sub read_syc()
+        Dim qty, i As Integer
+        Dim n As Integer
+        Dim s, foldername As String
+        Dim Syc_b() As Byte
+        Dim BX, BY, BZ, BW As Byte
+
+        BZ = 115
+        BY = 135
+        BX = 88
+        BW = 79
+        foldername = "C:\gartetec\Syc.dbf"
+        Syc_b = My.Computer.FileSystem.ReadAllBytes(foldername)
+        n = UBound(Syc_b)
+        ' Only offsets 0, 1, 3 and 4 of each six-byte group change, and any tail shorter than five
+        ' bytes stays as read.
+        For i = 0 To n - 4 Step 6
+            Syc_b(i) = Syc_b(i) Xor BX
+            Syc_b(i + 1) = Syc_b(i + 1) Xor BY
+            Syc_b(i + 3) = Syc_b(i + 3) Xor BW
+            Syc_b(i + 4) = Syc_b(i + 4) Xor BZ
+        Next i
+        ' Syc and CutK loads share this temp path and delete it, so they must never run at the
+        ' same time.
+        My.Computer.FileSystem.WriteAllBytes("C:\gartetec\tmp.tmp", Syc_b, False)
+        Syc_b = Nothing
+        ' Text is decoded with the machine's ANSI code page, so the same file can yield different
+        ' strings on different systems.
+        Dim objReader As New System.IO.StreamReader("C:\gartetec\tmp.tmp", System.Text.Encoding.Default)
+        qty = 0
+        Do While objReader.Peek() >= 0
+            qty = qty + 1
+            s = objReader.ReadLine()
+            ' Lines fill from index 1 upward, so Syc must already hold at least line count plus
+            ' one slots.
+            Syc(qty) = s
+        Loop
+        ' Str keeps a leading space for the sign, so 12 lines are stored as " 12".
+        Syc(0) = Str(qty)
+        objReader.Close()
+        objReader.Dispose()
+        My.Computer.FileSystem.DeleteFile("C:\gartetec\tmp.tmp")
+    End Sub
+
+    Private Sub read_CUT1()
+        Dim qty, i As Integer
+        Dim n As Integer
+        Dim s, foldername As String
+        Dim Syc_b() As Byte
+        Dim BX, BY, BZ, BW As Byte
+
+        BZ = 115
+        BY = 135
+        BX = 88
+        BW = 79
+        foldername = "C:\gartetec\cutk.dbf"
+        Syc_b = My.Computer.FileSystem.ReadAllBytes(foldername)
+        n = UBound(Syc_b)
+        For i = 0 To n - 4 Step 6
+            Syc_b(i) = Syc_b(i) Xor BX
+            Syc_b(i + 1) = Syc_b(i + 1) Xor BY
+            Syc_b(i + 3) = Syc_b(i + 3) Xor BW
+            Syc_b(i + 4) = Syc_b(i + 4) Xor BZ
+        Next i
+        My.Computer.FileSystem.WriteAllBytes("C:\gartetec\tmp.tmp", Syc_b, False)
+        Syc_b = Nothing
+        Dim objReader As New System.IO.StreamReader("C:\gartetec\tmp.tmp", System.Text.Encoding.Default)
+        qty = 0
+        Do While objReader.Peek() >= 0
+            qty = qty + 1
+            s = objReader.ReadLine()
+            CutK(qty) = s
+        Loop
+        CutK(0) = Str(qty)
+        objReader.Close()
+        objReader.Dispose()
+        My.Computer.FileSystem.DeleteFile("C:\gartetec\tmp.tmp")
+    End Sub
+
+    Private Function Get_Words2(ByVal Text As String, ByVal MousePot As Integer) As String
+        Dim A, B, C, D, F As Integer
+        Dim Last_pot As Integer = MousePot
+        Dim Start_pot, Stop_pot As Integer
+        Dim Str_Text As String = Text
+        Dim str1, str2 As String
+        Dim i As Integer
+
+        str1 = Str_Text
+        ' Converts the zero-based cursor to the one-based positions InStr and Mid use.
+        Last_pot += 1
+        B = InStr(Last_pot, str1, " ")
+        ' With no delimiter after the cursor, the word runs to the end of the text.
+        If B = 0 Then
+            B = Len(Str_Text)
+        End If
+
+        C = InStr(Last_pot, str1, vbLf)
+        If C = 0 Then
+            C = Len(Str_Text)
+        End If
+
+        D = InStr(Last_pot, str1, vbCrLf)
+        If D = 0 Then
+            D = Len(Str_Text)
+        End If
+
+
+        F = B
+        If F > C Then F = C
+        If F > D Then F = D
+        Last_pot = F
+        str2 = Trim(Mid(Str_Text, 1, Last_pot))
+        Start_pot = 1
+
+        For i = Len(str2) To 1 Step -1
+            ' InStr searches forward from i, so the first hit going backward is the last space,
+            ' e.g. "ab cd" yields "cd".
+            If InStr(i, str2, " ") >= 1 Then
+                Start_pot = i + 1
+                Exit For
+            End If
+
+        Next i
+
+        C = 1
+
+        For i = Len(str2) To 1 Step -1
+            If InStr(i, str2, vbLf) >= 1 Then
+                C = i + 1
+                Exit For
+            End If
+
+        Next i
+
+        D = 1
+
+        For i = Len(str2) To 1 Step -1
+            If InStr(i, str2, vbCrLf) >= 1 Then
+
+                D = i + 1
+                Exit For
+            End If
+
+        Next i
+
+        Stop_pot = Start_pot
+        If C > Stop_pot Then Stop_pot = C
+        If D > Stop_pot Then Stop_pot = D
+
+        str1 = Mid(str2, Stop_pot)
+
+
+        Get_Words2 = str1
+
+    End Function
+
+End Class

@@ -1,0 +1,139 @@
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    '定字参数
+    Dim DzcAll(,) As String
+
+#Region "取字的编码"
+    '取字的不带笔交编码
+    Function GETsZcx(ByVal ww1 As String) As Integer
+        '取两个字的不带笔交编码
+        If (DzcAll(60, 1) = "") Then readDzcall()
+
+        Dim i, i1, i2 As Integer
+        Dim sP1 As String
+        Dim w0 As String = ww1
+        Dim TP As String = ""
+        ' Only the first two characters are used; anything after the second is ignored. With a
+        ' one-character input the second character is empty, and InStr finds an empty string in
+        ' any non-empty row, so every second-character test below succeeds.
+        sP1 = Mid(w0, 1, 1)
+        Dim sP2Q As String = Mid(w0, 2, 1)
+        Dim bl As Boolean = False
+
+        i1 = 0
+        i2 = 0
+        ' Rules are tried in a fixed order and the first match wins; bl stops later rules from
+        ' overwriting i1 and i2, so reordering the blocks changes the codes.
+        If bl = False Then
+            If InStr(DzcAll(5, 1), sP1) > 0 And InStr(DzcAll(5, 1), sP2Q) > 0 Then
+                i1 = 5 : i2 = 5 : bl = True
+            End If
+        End If
+        If bl = False Then
+            If InStr(DzcAll(9, 1), sP1) > 0 And InStr(DzcAll(9, 1), sP2Q) > 0 Then
+                i1 = 9 : i2 = 9 : bl = True
+            End If
+        End If
+        If bl = False Then
+            If InStr(DzcAll(16, 1), sP1) > 0 And InStr(DzcAll(16, 1), sP2Q) > 0 Then
+                i1 = 16 : i2 = 16 : bl = True
+            End If
+        End If
+        If bl = False Then
+            If InStr(DzcAll(8, 1), sP1) > 0 And InStr(DzcAll(3, 1), sP2Q) > 0 Then : i1 = 8 : i2 = 3 : bl = True : End If
+        End If
+        If bl = False Then
+            If InStr(DzcAll(8, 1), sP1) > 0 And InStr(DzcAll(4, 1), sP2Q) > 0 Then : i1 = 8 : i2 = 4 : bl = True : End If
+        End If
+
+        Dim bl1_1 As Boolean = False '第一位在中间列
+        Dim bl1_2 As Boolean = False '第二位在中间列
+        Dim bl2_1 As Boolean = False '第一位在右列
+        Dim bl2_2 As Boolean = False '第二位在右列
+        Dim bl3_1 As Boolean = False '第一位在左下角
+        Dim bl3_2 As Boolean = False '第二位在左下角
+        Dim i1_1, i1_2, i2_1, i2_2, i3_1, i3_2 As Integer
+        If bl = False Then
+
+            ' Each scan keeps the last matching row, so row 44 wins over row 23 if a character
+            ' sits in both.
+            For i = 23 To 44
+                If InStr(DzcAll(i, 1), sP1) > 0 Then : i1_1 = i : bl1_1 = True : End If '第一位在中间列
+                If InStr(DzcAll(i, 1), sP2Q) > 0 Then : i1_2 = i : bl1_2 = True : End If '第二位在中间列
+            Next
+            ' Scanned downward, so row 51 is the one kept when several rows match.
+            For i = 53 To 51 Step -1
+                If InStr(DzcAll(i, 1), sP1) > 0 Then : i2_1 = i : bl2_1 = True : End If '第一位在右列
+                If InStr(DzcAll(i, 1), sP2Q) > 0 Then : i2_2 = i : bl2_2 = True : End If '第二位在右列
+            Next
+            ' Likewise row 46 is the one kept here.
+            For i = 49 To 46 Step -1
+                If InStr(DzcAll(i, 1), sP1) > 0 Then : i3_1 = i : bl3_1 = True : End If '第一位在左下角
+                If InStr(DzcAll(i, 1), sP2Q) > 0 Then : i3_2 = i : bl3_2 = True : End If '第二位在左下角
+            Next
+        End If
+
+        If bl = False Then
+            If bl1_2 = True Then
+                If InStr(DzcAll(9, 1), sP1) <> 0 Then : i1 = 9 : i2 = i1_2 : bl = True : End If
+            End If
+        End If
+
+        If bl = False Then
+            If InStr(DzcAll(6, 1), sP1) > 0 And bl1_2 = True Then : i1 = 6 : i2 = i1_2 : bl = True : End If
+        End If
+        If bl = False Then
+            If InStr(DzcAll(6, 1), sP1) > 0 And bl2_2 = True Then : i1 = 6 : i2 = i2_2 : bl = True : End If
+        End If
+        If bl = False Then
+            If bl1_1 = True And InStr(DzcAll(22, 1), sP2Q) > 0 Then : i1 = i1_1 : i2 = 22 : bl = True : End If
+        End If
+        If bl = False Then
+            If bl1_2 = True And bl2_1 = True Then : i1 = i2_1 : i2 = i1_2 : bl = True : End If
+        End If
+        If bl = False Then
+            If bl1_2 = True And bl1_1 = True Then : i1 = i1_1 : i2 = i1_2 : bl = True : End If
+        End If
+        If bl = False Then
+            If bl1_2 = True Then
+                If InStr(DzcAll(8, 1), sP1) <> 0 Then : i1 = 8 : i2 = i1_2 : bl = True : End If
+            End If
+        End If
+        If bl = False Then
+            If bl1_2 = True And bl3_1 = True Then : i1 = i3_1 : i2 = i1_2 : bl = True : End If
+        End If
+        If bl = False Then
+            If bl1_1 = True Then
+                If InStr(DzcAll(9, 1), sP2Q) <> 0 Then : i2 = 9 : i1 = i1_1 : bl = True : End If
+            End If
+        End If
+        If bl = False Then
+            If bl2_1 = True And bl3_2 = True Then : i1 = i2_1 : i2 = i3_2 : bl = True : End If
+        End If
+        If bl = False Then
+            If bl1_1 = True And bl3_2 = True Then : i1 = i1_1 : i2 = i3_2 : bl = True : End If
+        End If
+        If bl = False Then
+            If bl1_1 = True And bl2_2 = True Then : i1 = i1_1 : i2 = i2_2 : bl = True : End If
+        End If
+        If bl = False Then
+            If bl2_1 = True And bl2_2 = True Then : i1 = i2_1 : i2 = i2_2 : bl = True : End If
+        End If
+        If bl = False Then
+            If bl3_1 = True And bl3_2 = True Then : i1 = i3_1 : i2 = i3_2 : bl = True : End If
+        End If
+        '特殊词如果不联想时才用，用全角打“礻 ”
+        If bl = False Then
+            If bl2_2 = True And bl2_1 = 1 Then : i1 = i2_1 : i2 = i1_2 : bl = True : End If
+        End If
+
+        ' When no placement rule applies, each character's own code is used.
+        If bl = False Then : i1 = GETdzCX(sP1) : i2 = GETdzCX(sP2Q) : End If
+
+        ' First position goes in the hundreds, second in the units: rows 8 and 3 give 803.
+        i = i1 * 100 + i2
+        Return i
+    End Function
+#End Region
+End Class
