@@ -101,6 +101,68 @@ Partial Public Class Form1
         My.Computer.FileSystem.DeleteFile("C:\gartetec\tmp.tmp")
     End Sub
 
+    ''' <summary>
+    ''' Reads one data file of C:\gartetec\ with read_syc's keys and returns its lines, the first
+    ''' at index 1 and the count at index 0.
+    ''' </summary>
+    Private Function ReadDbfLines(ByVal filename As String) As String()
+        Dim i, n As Integer
+        Dim b() As Byte = My.Computer.FileSystem.ReadAllBytes("C:\gartetec\" + filename)
+        n = UBound(b)
+        For i = 0 To n - 4 Step 6
+            b(i) = b(i) Xor 88
+            b(i + 1) = b(i + 1) Xor 135
+            b(i + 3) = b(i + 3) Xor 79
+            b(i + 4) = b(i + 4) Xor 115
+        Next i
+        Dim lines As New List(Of String)
+        lines.Add("")
+        Using objReader As New System.IO.StreamReader(New System.IO.MemoryStream(b), System.Text.Encoding.Default)
+            Do While objReader.Peek() >= 0
+                lines.Add(objReader.ReadLine())
+            Loop
+        End Using
+        lines(0) = Str(lines.Count - 1)
+        Return lines.ToArray()
+    End Function
+
+    ''' <summary>
+    ''' TxK(k) takes line k: the words of k characters, each followed by one separator.
+    ''' </summary>
+    Private Sub ReadTxk()
+        Dim L() As String = ReadDbfLines("Txk.dbf")
+        For i As Integer = 1 To Math.Min(UBound(L), UBound(TxK))
+            TxK(i) = L(i)
+        Next
+    End Sub
+
+    Private Sub Read_DLC_AA()
+        Dim L() As String = ReadDbfLines("Dlc_aa.dbf")
+        For i As Integer = 1 To Math.Min(UBound(L), UBound(Dlc_aa))
+            Dlc_aa(i) = L(i)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' DzcAll(k, 1) takes line k, the characters of category k (1 to 60).
+    ''' </summary>
+    Private Sub readDzcall()
+        Dim L() As String = ReadDbfLines("Dzcall.dbf")
+        For i As Integer = 1 To Math.Min(UBound(L), UBound(DzcAll, 1))
+            DzcAll(i, 1) = L(i)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Lines 1 to 5 hold the five notes (宫 商 角 徽 羽), lines 6 to 9 the mouth shapes (开 齐 合 撮).
+    ''' </summary>
+    Private Sub Read4H5Y()
+        Dim L() As String = ReadDbfLines("4H5Y.dbf")
+        ReDim Preserve L(9)
+        Wuyin_gong = L(1) : Wuyin_shang = L(2) : Wuyin_jiao = L(3) : Wuyin_hui = L(4) : Wuyin_yu = L(5)
+        Kaikou = L(6) : Qikou = L(7) : HeKou = L(8) : CuoKou = L(9)
+    End Sub
+
     Private Function Get_Words2(ByVal Text As String, ByVal MousePot As Integer) As String
         Dim A, B, C, D, F As Integer
         Dim Last_pot As Integer = MousePot

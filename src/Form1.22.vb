@@ -292,6 +292,31 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' The other characters of c's DzcAll row, run together ("" when c is in no row).
+    ''' </summary>
+    Private Function BK_w2w_dz(ByVal c As String) As String
+        Dim row As Integer = GETdzCX(c)
+        If row = 0 Then Return ""
+        Return Replace(Replace(DzcAll(row, 1), c, ""), " ", "")
+    End Function
+
+    ''' <summary>
+    ''' The two-character words of TxK(2), other than w, whose GETsZcx code equals that of w, run
+    ''' together with no separator.
+    ''' </summary>
+    Private Function BK_w2w_Sz(ByVal w As String) As String
+        If Len(TxK(2)) <= 1 Then ReadTxk()
+        Dim code As Integer = GETsZcx(w)
+        Dim sb As New System.Text.StringBuilder()
+        Dim p As String
+        For i As Integer = 1 To Len(TxK(2)) Step 3
+            p = Mid(TxK(2), i, 2)
+            If Len(p) = 2 AndAlso p <> w AndAlso GETsZcx(p) = code Then sb.Append(p)
+        Next
+        Return sb.ToString()
+    End Function
+
+    ''' <summary>
     ''' Builds counterpart candidates for each unit of the TextBox6 line. TextBox38.Tag is the unit
     ''' being offered and Button121.Tag is the stop index.
     ''' </summary>

@@ -463,6 +463,52 @@ Partial Public Class Form1
 
 
     ''' <summary>
+    ''' One mark per character, from the rhyme table of the system in Opt (精23韵 while Opt is
+    ''' empty): ○ found only in 平 groups, ● only in 仄 groups, ⊙ in both with a 平 group listed
+    ''' first, ◎ in both with a 仄 group first, ？ for a Chinese character the table lacks. Any
+    ''' other character is kept, so a poem's pattern keeps its lines and punctuation.
+    ''' </summary>
+    Public Function T2PZ(ByVal text As String) As String
+        Dim tbl() As String, sep As String, i, n, di As Integer
+        Dim c As String, ping, ze As Boolean, first As String
+        Select Case Opt
+            Case "民国18韵" : tbl = Yun18 : sep = "】"
+            Case "新14韵" : tbl = Yun14 : sep = "】"
+            Case "平水韵" : tbl = YunPS : sep = "*/"
+            Case "词林正韵" : tbl = YunCLzy : sep = "\"
+            Case Else : tbl = Yun21 : sep = "*"
+        End Select
+        Dim sb As New System.Text.StringBuilder()
+        For i = 1 To Len(text)
+            c = Mid(text, i, 1)
+            If AscW(c) < &H3400 Or AscW(c) > &H9FFF Then
+                sb.Append(c)
+                Continue For
+            End If
+            ping = False : ze = False : first = ""
+            If tbl IsNot Nothing Then
+                For n = 1 To UBound(tbl)
+                    di = InStr(tbl(n), sep)
+                    If di > 0 AndAlso InStr(di + Len(sep), tbl(n), c) > 0 Then
+                        If InStr(Mid(tbl(n), 1, di - 1), "平") > 0 Then ping = True Else ze = True
+                        If first = "" Then first = IIf(ping, "⊙", "◎")
+                    End If
+                Next n
+            End If
+            If ping And ze Then
+                sb.Append(first)
+            ElseIf ping Then
+                sb.Append("○")
+            ElseIf ze Then
+                sb.Append("●")
+            Else
+                sb.Append("？")
+            End If
+        Next i
+        Return sb.ToString()
+    End Function
+
+    ''' <summary>
     ''' The two marks pass when either one is a rhyme mark or when they are opposite (○ with ●). Two
     ''' identical marks fail.
     ''' </summary>

@@ -4,6 +4,30 @@ Partial Public Class Form1
     '定字参数
     Dim DzcAll(,) As String
 
+    ''' <summary>
+    ''' Sizes the tables before anything fills them, makes the 31 buttons for characters with
+    ''' more than one reading and fills ComboBox2.
+    ''' </summary>
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim i As Integer
+        ReDim Expample(17, 20000) : ReDim Expamplen(17)
+        ReDim TxK(10) : ReDim Syc(1000) : ReDim CutK(20000) : ReDim Dlc_aa(10) : ReDim DzcAll(60, 1)
+        ReDim CkCiXinS(20000) : ReDim CkCiXinSn(20000) : ReDim wd(100) : ReDim Txt1(100)
+        ReDim hlp1(1000) : ReDim Lst1(1, 100) : ReDim Sgz(100)
+        ReDim Yun14(56) : ReDim Yun18(54) : ReDim YunPS(106) : ReDim Yun21(92) : ReDim YunCLzy(33)
+        ReDim But(30)
+        For i = 0 To 30
+            But(i) = New Button()
+            But(i).Location = New Point(4, 4 + 23 * i)
+            But(i).Size = New Size(40, 22)
+            But(i).Visible = False
+            Controls.Add(But(i))
+        Next i
+        For i = 0 To 31
+            ComboBox2.Items.Add(CStr(i))
+        Next i
+    End Sub
+
 #Region "取字的编码"
     '取字的不带笔交编码
     Function GETsZcx(ByVal ww1 As String) As Integer
@@ -135,5 +159,17 @@ Partial Public Class Form1
         i = i1 * 100 + i2
         Return i
     End Function
+    ''' <summary>
+    ''' The DzcAll row (1 to 60) whose characters hold c, 0 when none does.
+    ''' </summary>
+    Function GETdzCX(ByVal c As String) As Integer
+        If c = "" Then Return 0
+        If DzcAll(60, 1) = "" Then readDzcall()
+        For i As Integer = 1 To 60
+            If InStr(DzcAll(i, 1), c) > 0 Then Return i
+        Next
+        Return 0
+    End Function
+
 #End Region
 End Class
