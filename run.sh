@@ -7,7 +7,7 @@ cd "$(dirname "$0")"
 work="$PWD/run"
 mkdir -p "$work/C:/gartetec"
 cp data/*.dbf "$work/C:/gartetec/" 2>/dev/null || true
-export MONO_IOMAP=all
+export MONO_IOMAP=all GARTETEC_WORK="$work"
 xrun() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x800x24" "$@"; fi; }
 case "${1:-}" in
   start)

@@ -112,7 +112,7 @@ Partial Public Class Form1
                             If bh = "去声" Then bh2 = "上声"
                             S = Mid(tmp1, 1, di - 3) + bh2
 
-                            For n = 1 To 54
+                            For n = 1 To 56
                                 If Mid(Yun14(n), 1, Len(S)) = S Then TextBox8.Text = TextBox8.Text + vbCrLf + Yun14(n)
                             Next n
                         End If
@@ -255,6 +255,10 @@ Partial Public Class Form1
         If Opt <> "平水韵" Then Yunold = Opt
         Label6.Text = Opt
      
+    End Sub
+    Private Sub ComboBox4_SelectedIndexChanged(sender As Object, e As EventArgs) '选择韵书
+        Opt = ComboBox4.Text
+        Buton9Click()
     End Sub
     Private Sub Button9_Click(sender As Object, e As EventArgs) '选择韵部
         Buton9Click()

@@ -55,6 +55,7 @@ Partial Public Class Form1
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
     Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
     Friend WithEvents Button66 As System.Windows.Forms.Button
     Friend WithEvents Button61 As System.Windows.Forms.Button
     Friend WithEvents Button62 As System.Windows.Forms.Button
@@ -259,6 +260,7 @@ Partial Public Class Form1
         Me.TextBox5 = New System.Windows.Forms.TextBox()
         Me.Button9 = New System.Windows.Forms.Button()
         Me.Label6 = New System.Windows.Forms.Label()
+        Me.ComboBox4 = New System.Windows.Forms.ComboBox()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.TextBox4 = New System.Windows.Forms.TextBox()
         Me.TextBox8 = New System.Windows.Forms.TextBox()
@@ -910,6 +912,11 @@ Partial Public Class Form1
         Me.Label6.Name = "Label6"
         Me.Label6.Text = ""
         Me.TabPage1.Controls.Add(Me.Label6)
+        Me.ComboBox4.Location = New System.Drawing.Point(300, 10)
+        Me.ComboBox4.Size = New System.Drawing.Size(140, 24)
+        Me.ComboBox4.Name = "ComboBox4"
+        Me.ComboBox4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.TabPage1.Controls.Add(Me.ComboBox4)
         Me.Label7.Location = New System.Drawing.Point(10, 44)
         Me.Label7.Size = New System.Drawing.Size(590, 20)
         Me.Label7.Name = "Label7"
@@ -1516,6 +1523,7 @@ Partial Public Class Form1
         AddHandler Me.RadioButton12.CheckedChanged, AddressOf RadioButton12_CheckedChanged
         AddHandler Me.RadioButton11.CheckedChanged, AddressOf RadioButton11_CheckedChanged
         AddHandler Me.Button128.Click, AddressOf Button128_Click
+        AddHandler Me.ComboBox4.SelectedIndexChanged, AddressOf ComboBox4_SelectedIndexChanged
         AddHandler Me.Button9.Click, AddressOf Button9_Click
         AddHandler Me.TextBox5.TextChanged, AddressOf TextBox5_TextChanged
         AddHandler Me.Button16.Click, AddressOf Button16_Click

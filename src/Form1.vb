@@ -26,6 +26,25 @@ Partial Public Class Form1
         For i = 0 To 31
             ComboBox2.Items.Add(CStr(i))
         Next i
+        ' The five rhyme tables stand in Syc.dbf in this order, one group per line.
+        read_syc()
+        For i = 1 To 56 : Yun14(i) = Syc(i) : Next i
+        For i = 1 To 54 : Yun18(i) = Syc(56 + i) : Next i
+        For i = 1 To 106 : YunPS(i) = Syc(110 + i) : Next i
+        For i = 1 To 92 : Yun21(i) = Syc(216 + i) : Next i
+        For i = 1 To 33 : YunCLzy(i) = Syc(308 + i) : Next i
+        ' CK1 runs the 平 group lines together: a group is 平 when its name holds 平.
+        Dim head As String
+        CK1 = ""
+        For i = 1 To 341
+            head = Syc(i)
+            For Each sep As String In New String() {"】", "*/", "\"}
+                If InStr(head, sep) > 0 Then head = Mid(head, 1, InStr(head, sep))
+            Next
+            If InStr(head, "平") > 0 Then CK1 &= Syc(i)
+        Next i
+        ComboBox4.Items.AddRange(New String() {"精23韵", "新14韵", "民国18韵", "平水韵", "词林正韵"})
+        ComboBox4.SelectedIndex = 0
     End Sub
 
 #Region "取字的编码"

@@ -8,6 +8,8 @@ Public Module Harness
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
 
     Public Function OpenForm() As gartetec.Form1
+        ' The runner starts in the test assembly's folder; the program runs from run/, which holds C:/gartetec/.
+        Environment.CurrentDirectory = Environment.GetEnvironmentVariable("GARTETEC_WORK")
         Dim f As New gartetec.Form1()
         f.Show()
         Application.DoEvents()
