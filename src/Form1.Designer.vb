@@ -522,27 +522,27 @@ Partial Public Class Form1
         Me.rb1.Location = New System.Drawing.Point(410, 54)
         Me.rb1.Size = New System.Drawing.Size(190, 24)
         Me.rb1.Name = "rb1"
-        Me.rb1.Text = "AA 叠字"
+        Me.rb1.Text = "叠字"
         Me.GroupBox3.Controls.Add(Me.rb1)
         Me.rb22.Location = New System.Drawing.Point(410, 81)
         Me.rb22.Size = New System.Drawing.Size(190, 24)
         Me.rb22.Name = "rb22"
-        Me.rb22.Text = "AABB 叠词"
+        Me.rb22.Text = "双声"
         Me.GroupBox3.Controls.Add(Me.rb22)
         Me.rb4.Location = New System.Drawing.Point(410, 108)
         Me.rb4.Size = New System.Drawing.Size(190, 24)
         Me.rb4.Name = "rb4"
-        Me.rb4.Text = "ABAB 叠词"
+        Me.rb4.Text = "叠韵"
         Me.GroupBox3.Controls.Add(Me.rb4)
         Me.RadioButton12.Location = New System.Drawing.Point(410, 135)
         Me.RadioButton12.Size = New System.Drawing.Size(190, 24)
         Me.RadioButton12.Name = "RadioButton12"
-        Me.RadioButton12.Text = "反义词对"
+        Me.RadioButton12.Text = "反义词"
         Me.GroupBox3.Controls.Add(Me.RadioButton12)
         Me.RadioButton11.Location = New System.Drawing.Point(410, 162)
         Me.RadioButton11.Size = New System.Drawing.Size(190, 24)
         Me.RadioButton11.Name = "RadioButton11"
-        Me.RadioButton11.Text = "近义词对"
+        Me.RadioButton11.Text = "近义词"
         Me.GroupBox3.Controls.Add(Me.RadioButton11)
         Me.rb2.Location = New System.Drawing.Point(410, 189)
         Me.rb2.Size = New System.Drawing.Size(190, 24)
@@ -993,7 +993,7 @@ Partial Public Class Form1
         Me.Button54.Location = New System.Drawing.Point(94, 38)
         Me.Button54.Size = New System.Drawing.Size(80, 28)
         Me.Button54.Name = "Button54"
-        Me.Button54.Text = "词尾"
+        Me.Button54.Text = "声色"
         Me.TabPage3.Controls.Add(Me.Button54)
         Me.Button55.Location = New System.Drawing.Point(178, 38)
         Me.Button55.Size = New System.Drawing.Size(80, 28)
@@ -1033,12 +1033,12 @@ Partial Public Class Form1
         Me.Button118.Location = New System.Drawing.Point(178, 70)
         Me.Button118.Size = New System.Drawing.Size(80, 28)
         Me.Button118.Name = "Button118"
-        Me.Button118.Text = "叠词"
+        Me.Button118.Text = "联绵词"
         Me.TabPage3.Controls.Add(Me.Button118)
         Me.Button123.Location = New System.Drawing.Point(262, 70)
         Me.Button123.Size = New System.Drawing.Size(80, 28)
         Me.Button123.Name = "Button123"
-        Me.Button123.Text = "名物"
+        Me.Button123.Text = "事物"
         Me.TabPage3.Controls.Add(Me.Button123)
         Me.GroupBox5.Location = New System.Drawing.Point(10, 104)
         Me.GroupBox5.Size = New System.Drawing.Size(590, 180)
