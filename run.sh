@@ -7,7 +7,8 @@ cd "$(dirname "$0")"
 work="$PWD/run"
 mkdir -p "$work/C:/gartetec"
 cp data/*.dbf "$work/C:/gartetec/" 2>/dev/null || true
-export MONO_IOMAP=all GARTETEC_WORK="$work"
+# C.UTF-8 and no X input method: Mono's keyboard input crashes in XIM under Xvfb without them
+export MONO_IOMAP=all GARTETEC_WORK="$work" LANG=C.UTF-8 MONO_WINFORMS_XIM_STYLE=disabled
 xrun() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x800x24" "$@"; fi; }
 case "${1:-}" in
   start)

@@ -723,6 +723,62 @@ Partial Public Class Form1
     End Sub
 
 
+    ''' <summary>
+    ''' 诗 or 词: Opd takes the checked radio button's type, and Lst1 and ComboBox1 take that type's
+    ''' forms from Gelv.dbf (type*name*pattern, the pattern's lines joined by /).
+    ''' </summary>
+    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs)
+        If Not CType(sender, RadioButton).Checked Then Exit Sub
+        Dim L() As String = ReadDbfLines("Gelv.dbf")
+        Dim f() As String, n As Integer = 0
+        Opd = CType(sender, RadioButton).Text
+        ComboBox1.Items.Clear()
+        For i As Integer = 1 To UBound(L)
+            f = Split(L(i), "*")
+            If UBound(f) = 2 AndAlso f(0) = Opd Then
+                Lst1(0, n) = f(1)
+                Lst1(1, n) = Replace(f(2), "/", vbCrLf)
+                ComboBox1.Items.Add(f(1))
+                n += 1
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The chosen form's pattern goes to RichTextBox2 and its lines to Sgz (Sgz(1) the first, as
+    ''' Txt1POSLine counts); Oppz is cleared so that the save header names the form.
+    ''' </summary>
+    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs)
+        If ComboBox1.SelectedIndex < 0 Then Exit Sub
+        Dim L() As String = Split(Lst1(1, ComboBox1.SelectedIndex), vbCrLf)
+        RichTextBox2.Text = Lst1(1, ComboBox1.SelectedIndex)
+        For i As Integer = 1 To UBound(Sgz)
+            Sgz(i) = If(i <= L.Length, L(i - 1), "")
+        Next
+        Oppz = ""
+    End Sub
+
+    ''' <summary>
+    ''' On every change and caret move of the editor: Txt1 takes its lines (Txt1(0) the first),
+    ''' Txt1POSLine the caret's line (1 for the first) and TextBox10 that line's pattern. A change
+    ''' of the text sets T1_change2 and shows the buttons for characters with two readings.
+    ''' </summary>
+    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs)
+        Dim t As String = Replace(TextBox1.Text, vbCr, "")
+        Dim L() As String = Split(t, vbLf)
+        For i As Integer = 0 To UBound(Txt1)
+            Txt1(i) = If(i <= UBound(L), L(i), "")
+        Next
+        Txt1POSLine = Len(Mid(t, 1, TextBox1.SelectionStart)) - Len(Replace(Mid(t, 1, TextBox1.SelectionStart), vbLf, "")) + 1
+        Dim P() As String = Split(Replace(RichTextBox2.Text, vbCr, ""), vbLf)
+        TextBox10.Text = If(Txt1POSLine <= P.Length, P(Txt1POSLine - 1), "")
+        If TextBox1.Text <> Txt1_old Then
+            Txt1_old = TextBox1.Text
+            T1_change2 = True
+            ShowPZwords()
+        End If
+    End Sub
+
     Private Sub ShowT14T16()
         Dim tmp0 As String,  ik As Integer
 

@@ -5,6 +5,7 @@ Partial Public Class Form1
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
     Friend WithEvents Button17 As System.Windows.Forms.Button
     Friend WithEvents Button16 As System.Windows.Forms.Button
     Friend WithEvents Button65 As System.Windows.Forms.Button
@@ -16,7 +17,6 @@ Partial Public Class Form1
     Friend WithEvents Button36 As System.Windows.Forms.Button
     Friend WithEvents Button46 As System.Windows.Forms.Button
     Friend WithEvents Button58 As System.Windows.Forms.Button
-    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents Button24 As System.Windows.Forms.Button
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
@@ -134,6 +134,7 @@ Partial Public Class Form1
     Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button105 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
 
     Public Sub New()
         InitializeComponent()
@@ -151,6 +152,7 @@ Partial Public Class Form1
         Me.Timer3 = New System.Windows.Forms.Timer(Me.components)
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.RadioButton1 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton2 = New System.Windows.Forms.RadioButton()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.RichTextBox2 = New System.Windows.Forms.RichTextBox()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
@@ -167,8 +169,6 @@ Partial Public Class Form1
         Me.Button58 = New System.Windows.Forms.Button()
         Me.GroupBox17 = New System.Windows.Forms.GroupBox()
         Me.Label35 = New System.Windows.Forms.Label()
-        Me.midRBox1 = New System.Windows.Forms.GroupBox()
-        Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.GroupBox10 = New System.Windows.Forms.GroupBox()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
@@ -354,6 +354,8 @@ Partial Public Class Form1
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button105 = New System.Windows.Forms.Button()
         Me.Text2 = New System.Windows.Forms.TextBox()
+        Me.midRBox1 = New System.Windows.Forms.GroupBox()
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.SuspendLayout()
         Me.Panel1.Location = New System.Drawing.Point(50, 4)
         Me.Panel1.Size = New System.Drawing.Size(90, 28)
@@ -365,6 +367,11 @@ Partial Public Class Form1
         Me.RadioButton1.Text = "诗"
         Me.RadioButton1.Checked = True
         Me.Panel1.Controls.Add(Me.RadioButton1)
+        Me.RadioButton2.Location = New System.Drawing.Point(46, 3)
+        Me.RadioButton2.Size = New System.Drawing.Size(40, 22)
+        Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Text = "词"
+        Me.Panel1.Controls.Add(Me.RadioButton2)
         Me.ComboBox1.Location = New System.Drawing.Point(150, 6)
         Me.ComboBox1.Size = New System.Drawing.Size(250, 24)
         Me.ComboBox1.Name = "ComboBox1"
@@ -446,17 +453,6 @@ Partial Public Class Form1
         Me.Label35.Text = "30"
         Me.Label35.Font = New System.Drawing.Font(Me.Font.FontFamily, 14.0!)
         Me.GroupBox17.Controls.Add(Me.Label35)
-        Me.midRBox1.Location = New System.Drawing.Point(602, 0)
-        Me.midRBox1.Size = New System.Drawing.Size(620, 740)
-        Me.midRBox1.Name = "midRBox1"
-        Me.midRBox1.Text = ""
-        Me.Controls.Add(Me.midRBox1)
-        Me.PictureBox2.Location = New System.Drawing.Point(10, 20)
-        Me.PictureBox2.Size = New System.Drawing.Size(600, 560)
-        Me.PictureBox2.Name = "PictureBox2"
-        Me.PictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
-        Me.PictureBox2.Image = My.Resources._777
-        Me.midRBox1.Controls.Add(Me.PictureBox2)
         Me.GroupBox2.Location = New System.Drawing.Point(602, 0)
         Me.GroupBox2.Size = New System.Drawing.Size(620, 740)
         Me.GroupBox2.Name = "GroupBox2"
@@ -1391,6 +1387,17 @@ Partial Public Class Form1
         Me.Text2.Multiline = True
         Me.Text2.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.TabPage5.Controls.Add(Me.Text2)
+        Me.midRBox1.Location = New System.Drawing.Point(602, 0)
+        Me.midRBox1.Size = New System.Drawing.Size(620, 740)
+        Me.midRBox1.Name = "midRBox1"
+        Me.midRBox1.Text = ""
+        Me.Controls.Add(Me.midRBox1)
+        Me.PictureBox2.Location = New System.Drawing.Point(10, 20)
+        Me.PictureBox2.Size = New System.Drawing.Size(600, 560)
+        Me.PictureBox2.Name = "PictureBox2"
+        Me.PictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox2.Image = My.Resources._777
+        Me.midRBox1.Controls.Add(Me.PictureBox2)
         Me.Timer3.Interval = 1000
         Me.Timer3.Enabled = True
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
@@ -1531,6 +1538,9 @@ Partial Public Class Form1
         AddHandler Me.Button10.Click, AddressOf Button10_Click
         AddHandler Me.Button34.Click, AddressOf Button34_Click
         AddHandler Me.TextBox10.TextChanged, AddressOf TextBox10_TextChanged
+        AddHandler Me.RadioButton1.CheckedChanged, AddressOf RadioButton1_CheckedChanged
+        AddHandler Me.ComboBox1.SelectedIndexChanged, AddressOf ComboBox1_SelectedIndexChanged
+        AddHandler Me.TextBox1.TextChanged, AddressOf TextBox1_TextChanged
         AddHandler Me.TextBox13.TextChanged, AddressOf TextBox13_TextChanged
         AddHandler Me.Button45.Click, AddressOf Button45_Click
         AddHandler Me.Button2.Click, AddressOf Button2_Click
@@ -1556,6 +1566,9 @@ Partial Public Class Form1
         AddHandler Me.Label8.Click, AddressOf Label8_Click
         AddHandler Me.Label10.Click, AddressOf Label10_Click
         AddHandler Me.Label1.Click, AddressOf Label1_Click
+        AddHandler Me.RadioButton2.CheckedChanged, AddressOf RadioButton1_CheckedChanged
+        AddHandler Me.TextBox1.KeyUp, AddressOf TextBox1_TextChanged
+        AddHandler Me.TextBox1.MouseUp, AddressOf TextBox1_TextChanged
         AddHandler Me.Load, AddressOf Form1_Load
         Me.ResumeLayout(False)
     End Sub

@@ -45,6 +45,9 @@ Partial Public Class Form1
         Next i
         ComboBox4.Items.AddRange(New String() {"精23韵", "新14韵", "民国18韵", "平水韵", "词林正韵"})
         ComboBox4.SelectedIndex = 0
+        Dim H() As String = ReadDbfLines("Hlp1.dbf")
+        For i = 1 To Math.Min(UBound(H), 1000) : hlp1(i) = H(i) : Next i
+        RadioButton1_CheckedChanged(RadioButton1, EventArgs.Empty)
     End Sub
 
 #Region "取字的编码"
