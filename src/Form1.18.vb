@@ -163,6 +163,9 @@ Partial Public Class Form1
 
         GroupBox7.Visible = True
         GroupBox7.Location = myPoint
+        If Expamplen(8) = 0 Then
+            ReadLIB()
+        End If
 
     End Sub
 

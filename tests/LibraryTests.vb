@@ -1,0 +1,104 @@
+''' <summary>The example libraries: current-line examples, couplet examples and generated quatrains.</summary>
+Public Class LibraryTests
+    Private Shared Function Lines(ByVal t As String) As String()
+        Return t.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    <Fact>
+    Public Sub CurrentLineExamplesFitThePatternAndRhymeAndKey()
+        Using f = OpenForm()
+            f.ComboBox1.SelectedIndex = 0
+            f.TextBox1.Text = "白日依山尽" & vbCrLf & "黄河入海流"
+            f.TextBox1.SelectionStart = 8
+            Raise(f.TextBox1, "OnKeyUp", New KeyEventArgs(Keys.Right))
+            ClickOn(f.Button20)
+            f.CheckBox1.Checked = True
+            f.TextBox12.Text = "流"
+            Assert.Equal("韵部：【阳平侯】", f.Label19.Text)
+            Dim found = Lines(f.TextBox11.Text)
+            Assert.NotEmpty(found)
+            For Each l In found
+                Assert.Equal(5, l.Length)
+                Assert.Contains(l.Substring(4), f.Label20.Text)
+                Assert.True(f.Check_PZ("○○●●△", f.T2PZ(l)))
+            Next
+            f.CheckBox2.Checked = True
+            Assert.Contains("您得给个字", f.TextBox11.Text)
+            f.TextBox13.Text = "山"
+            Assert.All(Lines(f.TextBox11.Text), Sub(l) Assert.Contains("山", l))
+            f.TextBox12.Text = "看"
+            Assert.Equal("选到多音字了，换吧！", f.Label19.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CoupletsAndEndingsForThePatternAndRhyme()
+        Using f = OpenForm()
+            f.ComboBox1.SelectedIndex = 0
+            f.TextBox5.Text = "流"
+            CType(GetField(f, "_TextBox14"), TextBox).Text = "◎●○○●"
+            f.TextBox12.Text = "流"
+            f.CheckBox2.Checked = False
+            ClickOn(f.Button31)
+            Dim pairs = Lines(f.TextBox11.Text)
+            Assert.NotEmpty(pairs)
+            Assert.Contains(pairs(1).Substring(4), f.Label20.Text)
+            f.TextBox10.Text = "○○●●△"
+            ClickOn(f.Button34)
+            Dim ends = Lines(f.TextBox17.Text)
+            Assert.NotEmpty(ends)
+            Assert.All(ends, Sub(l) Assert.Contains(l.Substring(2), f.Label20.Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CoupletExamplesByCharacterPosition()
+        Using f = OpenForm()
+            ClickOn(f.Button58)
+            f.TextBox21.Text = "流"
+            Assert.Contains("侯", f.Label26.Text)
+            f.TextBox20.Text = "山"
+            f.CheckBox3.Checked = True
+            ClickOn(f.Button41)
+            Assert.Contains("山", f.TextBox22.Text)
+            ClickOn(f.Button32)
+            Assert.Contains("←--→", f.TextBox22.Text)
+            ClickOn(f.Button35)
+            Assert.Contains("山", f.TextBox22.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub QuatrainsNeedAPingGroupAndThenFillFourBoxes()
+        Using f = OpenForm()
+            ClickOn(f.Button46)
+            ClickOn(f.Button49)
+            Assert.Equal("必须先在模块[韵与韵尾]中指定韵。绝句，一定是平韵！", f.TextBox28.Text)
+            f.TextBox5.Text = "动"
+            ClickOn(f.Button49)
+            Assert.Equal("必须先在模块[韵与韵尾]中指定韵。绝句，一定是平韵！", f.TextBox28.Text)
+            f.TextBox5.Text = "东"
+            ClickOn(f.Button49)
+            Dim poem = Lines(f.TextBox27.Text)
+            Assert.Equal(4, poem.Length)
+            Assert.All(poem, Sub(l) Assert.Equal(5, l.Length))
+            DoubleClickOn(f.TextBox30)
+            Assert.Equal(3, f.ComboBox1.SelectedIndex)
+            Assert.Equal(f.TextBox30.Text, f.TextBox1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReadLIBAppendsWordsAndSingleLinesToTheLyricLibraries()
+        Using f = OpenForm()
+            CallMember(f, "ReadLIB")
+            Dim ex = CType(GetField(f, "Expample"), String(,))
+            Dim n = CType(GetField(f, "Expamplen"), Integer())
+            Dim txk = CType(GetField(f, "TxK"), String())
+            Assert.Equal(Mid(txk(4), 1, 4), ex(4, n(4) - Len(txk(4)) \ 5 + 1))
+            Assert.Equal(Mid(txk(3), 1, 3), ex(3, n(3) - Len(txk(3)) \ 4 + 1))
+            Assert.Equal(ex(1, n(1)), ex(5, n(5)))
+            Assert.Equal(ex(2, 1), ex(7, n(7) - n(2) + 1))
+        End Using
+    End Sub
+End Class
