@@ -133,9 +133,9 @@ Partial Public Class Form1
 
         TextBox35.Visible = False
         Randomize(Date.Now.Millisecond)
-        ' k runs from 1 to 29587, so k*5+1 starts at the second 5-character record at the earliest
-        ' (k=1 gives characters 6 to 9).
-        k = 1 + Int(Rnd() * 29587)
+        ' k runs from 1 to the count of 5-character records in TxK(4) less one, so k*5+1 starts a
+        ' whole record from the second on (k=1 gives characters 6 to 9).
+        k = 1 + Int(Rnd() * (Len(TxK(4)) \ 5 - 1))
         TextBox34.Text = Mid(TxK(4), k * 5 + 1, 4)
 
     End Sub
