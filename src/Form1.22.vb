@@ -577,6 +577,7 @@ Partial Public Class Form1
         If TextBox38.Tag = Button121.Tag Then
             TextBox38.Text = ""
             Label29.Text = "再点就重新对了！"
+            Exit Sub
 
         End If
         If TextBox38.Tag > Button121.Tag Then
