@@ -19,7 +19,7 @@ Partial Public Class Form1
         For i = 0 To 30
             But(i) = New Button()
             But(i).Location = New Point(4, 4 + 23 * i)
-            But(i).Size = New Size(40, 22)
+            But(i).Size = New Size(40, 25)
             But(i).Visible = False
             Controls.Add(But(i))
         Next i
