@@ -297,7 +297,7 @@ Partial Public Class Form1
     Private Function BK_w2w_dz(ByVal c As String) As String
         Dim row As Integer = GETdzCX(c)
         If row = 0 Then Return ""
-        Return Replace(Replace(DzcAll(row, 1), c, ""), " ", "")
+        Return Replace(DzcAll(row, 1), c, "")
     End Function
 
     ''' <summary>

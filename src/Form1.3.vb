@@ -769,7 +769,8 @@ Partial Public Class Form1
         For i As Integer = 0 To UBound(Txt1)
             Txt1(i) = If(i <= UBound(L), L(i), "")
         Next
-        Txt1POSLine = Len(Mid(t, 1, TextBox1.SelectionStart)) - Len(Replace(Mid(t, 1, TextBox1.SelectionStart), vbLf, "")) + 1
+        Dim before As String = Mid(TextBox1.Text, 1, TextBox1.SelectionStart)
+        Txt1POSLine = Len(before) - Len(Replace(before, vbLf, "")) + 1
         Dim P() As String = Split(Replace(RichTextBox2.Text, vbCr, ""), vbLf)
         TextBox10.Text = If(Txt1POSLine <= P.Length, P(Txt1POSLine - 1), "")
         If TextBox1.Text <> Txt1_old Then

@@ -36,7 +36,10 @@ Public Class FormsTests
     Public Sub CaretLineShowsItsPatternAndLushiCoupletLinesPickTheirPattern()
         Using f = OpenForm()
             f.ComboBox1.SelectedItem = "五言律诗·仄起首句不入韵"
-            f.TextBox1.Text = "白日依山尽" & vbCrLf & "黄河入海流"
+            f.TextBox1.Text = "白日依山尽" & vbCrLf & "黄河入海流" & vbCrLf & "欲穷千里目" & vbCrLf & "更上一层楼"
+            f.TextBox1.SelectionStart = 19
+            Raise(f.TextBox1, "OnKeyUp", New KeyEventArgs(Keys.Right))
+            Assert.Equal(3, GetField(f, "Txt1POSLine"))
             f.TextBox1.SelectionStart = 8
             Raise(f.TextBox1, "OnKeyUp", New KeyEventArgs(Keys.Right))
             Assert.Equal(2, GetField(f, "Txt1POSLine"))
