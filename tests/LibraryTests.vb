@@ -63,6 +63,9 @@ Public Class LibraryTests
             Assert.Contains("山", f.TextBox22.Text)
             ClickOn(f.Button32)
             Assert.Contains("←--→", f.TextBox22.Text)
+            f.TextBox22.SelectionStart = 1
+            Raise(f.TextBox22, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+            Assert.Equal(f.TextBox22.Text.Substring(0, 2), f.TextBox36.Text)
             ClickOn(f.Button35)
             Assert.Contains("山", f.TextBox22.Text)
         End Using
