@@ -48,6 +48,7 @@ Public Class RhymeTests
     Public Sub MarksFollowTheChosenSystem()
         Using f = OpenForm()
             Assert.Equal("○○○", f.T2PZ("白国竹"))
+            Assert.Equal("●●", f.T2PZ("你略"))
             f.ComboBox4.SelectedItem = "平水韵"
             Assert.Equal("●●●", f.T2PZ("白国竹"))
             ClickOn(f.Button36)
