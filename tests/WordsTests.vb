@@ -89,6 +89,9 @@ Public Class WordsTests
             Next
             Dim anWord = tagged.First(Function(l) l IsNot Nothing AndAlso l.EndsWith(",an,")).Substring(0, 2)
             Assert.DoesNotContain(anWord, Words(shown))
+            f.ComboBox3.SelectedItem = "d,副词"
+            Assert.Contains("忽然", Words(CStr(f.TextBox19.Tag)))
+            Assert.DoesNotContain("东风", Words(CStr(f.TextBox19.Tag)))
             f.TextBox16.Text = "山"
             ClickOn(f.Button66)
             Assert.All(Words(f.TextBox19.Text), Sub(w) Assert.Contains("山", w.Substring(0, 2)))
