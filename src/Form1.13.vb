@@ -11,6 +11,8 @@ Imports Microsoft.VisualBasic.Constants
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
+    Dim Words() As String
+
     ''' <summary>
     ''' Fills the table of single characters with their tags. Each entry is one string: the
     ''' character, then every tag followed by a comma, the last tag included. Readers have to split
@@ -23,7 +25,7 @@ Partial Public Class Form1
         ' throws NullReferenceException. Writing Words(2001) or higher throws
         ' IndexOutOfRangeException at run time, so three appends are possible before this bound
         ' has to grow.
-        Dim Words(2000) As String
+        ReDim Words(2000)
 
         ' The indices are written out by hand. Inserting an entry in the middle means renumbering
         ' every later line. If the same index is used twice, the later assignment silently

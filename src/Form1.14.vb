@@ -373,7 +373,7 @@ Partial Public Class Form1
             G11 = sr.ReadLine   '一行行读取
             ' Lines whose last three characters are ",n," go to CkCiXinSn and all other lines go
             ' to CkCiXinS. Both arrays are filled from index 1 upward.
-            If Mid(G11, Len(G11) - 2, 3) = ",n," Then
+            If G11.EndsWith(",n,") Then
                 n0 = n0 + 1
                 CkCiXinSn(n0) = Trim(G11)
             Else

@@ -95,7 +95,7 @@ Partial Public Class Form1
         Rh1 = Rh
 
         Dim Abx21(20000), Abx22(20000) As String
-        Dim R12, R11, R22, R21, Oking As Integer
+        Dim R12, R11, R22, R21, Oking, Rr As Integer
         Oking = 0
         p1 = ""
         p2 = ""
@@ -196,14 +196,17 @@ Partial Public Class Form1
                 Do
                     R11 += 1
                     qy = W1(1 + Int(Rnd() * Rh1)) '出韵句句首
-                    Do While if_Rrept(per, qy)
+                    ' At most P redraws: when every phrase repeats the poem, this try fails.
+                    Rr = 0
+                    Do While if_Rrept(per, qy) And Rr < P
+                        Rr += 1
                         qy = W1(1 + Int(Rnd() * Rh1))
                     Loop
 
                     ' p5 keeps the head of p3 and takes characters 4 to 6 of a class 11 phrase, so
                     ' it ends on a rhyme character.
                     p5 = Mid(p3, 1, 2) & Mid(qy, 4, 3)
-                    Dex = True
+                    Dex = Not if_Rrept(per, qy)
                     If InStr(Pjf, Mid(p5, 2, 1) & Mid(p5, 5, 1)) < 1 Then Dex = False
                     ' The alternative lines must also match Pj1 on characters 1 and 3, which is
                     ' stricter than the check on the first couplet.
@@ -220,13 +223,15 @@ Partial Public Class Form1
                     Do
                         R21 += 1
                         qy = W2(1 + Int(Rnd() * Rh2)) '出韵句句尾
-                        Do While if_Rrept(per, qy)
+                        Rr = 0
+                        Do While if_Rrept(per, qy) And Rr < P
+                            Rr += 1
                             qy = W2(1 + Int(Rnd() * Rh2))
                         Loop
                         ' p6 keeps the head of p1 and takes its ending from a class 12 phrase that
                         ' ends on the rhyme.
                         p6 = Mid(p1, 1, 2) & Mid(qy, 4, 3)
-                        Dex = True
+                        Dex = Not if_Rrept(per, qy)
                         If InStr(Pjf, Mid(p6, 2, 1) & Mid(p6, 5, 1)) < 1 Then Dex = False
                         If InStr(Pj1, Mid(p6, 1, 1) & Mid(p6, 3, 1)) < 1 Then Dex = False
                         If Dex = False Then p6 = ""

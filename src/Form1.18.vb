@@ -99,7 +99,7 @@ Partial Public Class Form1
         j = 0
 
         For i = 1 To endp
-            If hzMc = Mid(TxKp(i), 1, 1) Then
+            If hzMc = Mid(TxKp(i), 1, 1) And InStr(TextBox34.Text, TxKp(i)) < 1 Then
                 j += 1
                 ynum1(j) = TxKp(i)
             End If

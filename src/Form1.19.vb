@@ -364,8 +364,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Clothing category. The word list assigned at 364 replaces the one built at 358–362, so only
-    ''' the 364 list is parsed and shown.
+    ''' Clothing category. The second word list extends the first, and both are parsed and shown.
     ''' </summary>
     Private Sub Button76_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         GroupBox5.Visible = False
@@ -389,7 +388,7 @@ Partial Public Class Form1
         T1 = T1 & "绣袍n绣裙n绣衫n绣襦n衣被n衣褐n帷幕n衫衣n饰装n绣帽n绣鞋n衣袂n衮衣n黼帐n钿带n"
         T1 = T1 & "簟席n服饰n襁褓n帏帐n衮服n衣衾n凰叉n"
 
-        T1 = "铁衣n油幕n铁冠n蜡屐n绵衣n木屐n铁鞋n石枕n铜钗n革履n灰领n丝袜n丝带n丝巾n纸夹n"
+        T1 = T1 & "铁衣n油幕n铁冠n蜡屐n绵衣n木屐n铁鞋n石枕n铜钗n革履n灰领n丝袜n丝带n丝巾n纸夹n"
         T1 = T1 & "纸袋n丝织n棉被n铁幕n烟幕n线装n沙袋n木鞋n棉衣n灰褐n篾席n纸带n油鞋n油饰n油裙n"
         T1 = T1 & "烟袋n线衣n线毯n锦袍n铜冠n铁帽n丝衣n砂袋n棉絮n棉鞋n棉袜n棉毯n棉褥n珠帘n棉袍n"
         T1 = T1 & "棉帽n皮裤n貂袄n链带n矿带n高靴n胶鞋n铠甲n玉带n毛领n"

@@ -195,7 +195,8 @@ Partial Public Class Form1
         If F > C Then F = C
         If F > D Then F = D
         Last_pot = F
-        str2 = Trim(Mid(Str_Text, 1, Last_pot))
+        ' F is the delimiter's own position: Trim drops a space, TrimEnd a line break.
+        str2 = Trim(Mid(Str_Text, 1, Last_pot)).TrimEnd(ControlChars.Cr, ControlChars.Lf)
         Start_pot = 1
 
         For i = Len(str2) To 1 Step -1

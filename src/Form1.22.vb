@@ -383,6 +383,7 @@ Partial Public Class Form1
         Button121.Tag = n
         TextBox38.Tag = 0
         nn = 0
+        TextBox38.Text = ""
         If Len(ww(nn)) = 2 Then
             For i = 1 To Len(wd(nn)) Step 2
                 p1 = Mid(wd(nn), i, 2)
@@ -469,7 +470,7 @@ Partial Public Class Form1
         ' unit. i skips the second character so it is not tested as a start.
         ts = DzcAll(8, 1)
         tmp1 = DzcAll(3, 1) & DzcAll(4, 1) & ts
-        For i = 1 To Len(tmp)
+        For i = 1 To Len(tmp) - 1
             q1 = Mid(tmp, i, 1)
             q2 = Mid(tmp, i + 1, 1)
             If InStr(ts, q1) > 0 And InStr(tmp1, q2) > 0 Then
@@ -585,6 +586,7 @@ Partial Public Class Form1
             TextBox39.Text = ""
         End If
         j = TextBox38.Tag
+        TextBox38.Text = ""
         Label29.Text = "【" & ww(j) & T2PZ(ww(j)) & "】---点选一个     对仗词==>"
         If Len(ww(j)) = 2 Then
             For i = 1 To Len(wd(j)) Step 2

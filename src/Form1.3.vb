@@ -136,7 +136,7 @@ Partial Public Class Form1
                             End If
 
 
-                            tmp0 = S + vbCrLf
+                            tmp0 = tmp0 + S + vbCrLf
 
                         End If
 
@@ -788,12 +788,12 @@ Partial Public Class Form1
                 Select Case Txt1POSLine
                     Case 2, 3
                         TextBox14.Text = Sgz(2)
-                        Label18.Text = "【颈联】"
+                        Label18.Text = "【颔联】"
                         Label24.Text = "必须对仗"
                         Label22.Text = "按联"
                     Case 5, 6
                         TextBox14.Text = Sgz(5)
-                        Label18.Text = "【颔联】"
+                        Label18.Text = "【颈联】"
                         Label24.Text = "必须对仗"
                         Label22.Text = "按联"
                     Case Else

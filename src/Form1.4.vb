@@ -117,10 +117,9 @@ Partial Public Class Form1
             L = Len(Cj(A)) \ 2
             Cj(A) = Mid(Cj(A), 1, L) & vbCrLf & Mid(Cj(A), Len(Cj(A)) - L + 1, L)
         Next A
-        ' Couplets are grouped by where the first required character sits, measured after the line
-        ' break is inserted. Only slots 1 to 14 are printed, so A4(0), holding couplets that lack
-        ' the character, never appears.
-        If Len(S2) >= 1 Then
+        ' With the character filter on, couplets are grouped by where the first required character
+        ' sits, measured after the line break is inserted.
+        If CheckBox2.Checked = True And Len(S2) >= 1 Then
             S2 = Mid(S2, 1, 1)
             For A = 1 To N
                 S3 = Cj(A)
@@ -128,7 +127,7 @@ Partial Public Class Form1
                 K1 = K1 + 1
                 A4(L1) = A4(L1) & S3 & vbCrLf & vbCrLf
             Next A
-            For L = 1 To 14
+            For L = 1 To UBound(A4)
                 t3 = t3 & A4(L)
             Next L
         Else

@@ -23,7 +23,7 @@ Module Module1
     ''' </summary>
     Public Function MidB(ByVal value As String, ByVal start As Integer, Optional ByVal length As Integer = 1) As String
         Dim eg As New System.Text.UnicodeEncoding()
-        Dim buf() As Byte = New Byte(length) {}
+        Dim buf() As Byte = New Byte(length - 1) {}
         Dim temp() As Byte = eg.GetBytes(value)
         Array.Copy(temp, start - 1, buf, 0, length)
         Return eg.GetString(buf)

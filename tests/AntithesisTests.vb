@@ -22,6 +22,15 @@ Public Class AntithesisTests
             Assert.False(f.GroupBox14.Visible)
             Raise(f.TextBox38, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
             Assert.StartsWith("【" & units(0), f.Label29.Text)
+            ' Units without counterparts (龘 is in no class) leave the candidate box empty.
+            f.TextBox6.Text = "龘白日龘"
+            ClickOn(f.Button121)
+            Assert.Equal("龘*白日*龘*", f.TextBox37.Text)
+            Assert.Equal("", f.TextBox38.Text)
+            Raise(f.TextBox38, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+            Assert.NotEqual("", f.TextBox38.Text)
+            Raise(f.TextBox38, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+            Assert.Equal("", f.TextBox38.Text)
         End Using
     End Sub
 
@@ -34,6 +43,9 @@ Public Class AntithesisTests
                 ClickOn(b)
                 Assert.Matches("^\S[○●◎⊙]  ", f.TextBox31.Text)
             Next
+            ClickOn(f.Button76)
+            Assert.Contains("霓裳", f.TextBox31.Text)
+            Assert.Contains("铁衣", f.TextBox31.Text)
             ClickOn(f.Button87)
             Assert.StartsWith(Mid(CType(GetField(f, "DzcAll"), String(,))(9, 1), 1, 1), f.TextBox31.Text)
         End Using

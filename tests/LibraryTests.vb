@@ -43,11 +43,26 @@ Public Class LibraryTests
             Dim pairs = Lines(f.TextBox11.Text)
             Assert.NotEmpty(pairs)
             Assert.Contains(pairs(1).Substring(4), f.Label20.Text)
+            Dim all = f.TextBox11.Text
+            f.TextBox13.Text = "山"
+            ClickOn(f.Button31)
+            Assert.Equal(all, f.TextBox11.Text)
             f.TextBox10.Text = "○○●●△"
             ClickOn(f.Button34)
             Dim ends = Lines(f.TextBox17.Text)
             Assert.NotEmpty(ends)
             Assert.All(ends, Sub(l) Assert.Contains(l.Substring(2), f.Label20.Text))
+            ' A seven-character couplet whose required character first stands in the last places of its second line.
+            Dim ex = CType(GetField(f, "Expample"), String(,))
+            Dim n = CType(GetField(f, "Expamplen"), Integer())
+            Dim c = Enumerable.Range(1, n(9)).Select(Function(i) ex(9, i)).First(Function(z) Len(z) = 14 AndAlso InStr(z, Mid(z, 13, 1)) = 13)
+            f.TextBox5.Text = Mid(c, 14, 1)
+            CType(GetField(f, "_TextBox14"), TextBox).Text = "◎◎◎◎◎◎◎"
+            f.TextBox12.Text = Mid(c, 14, 1)
+            f.CheckBox2.Checked = True
+            f.TextBox13.Text = Mid(c, 13, 1)
+            ClickOn(f.Button31)
+            Assert.Contains(Mid(c, 1, 7) & vbCrLf & Mid(c, 8, 7), f.TextBox11.Text)
         End Using
     End Sub
 
@@ -63,6 +78,9 @@ Public Class LibraryTests
             Assert.Contains("山", f.TextBox22.Text)
             ClickOn(f.Button32)
             Assert.Contains("←--→", f.TextBox22.Text)
+            Dim atEnd = f.TextBox22.GetPositionFromCharIndex(9)
+            Raise(f.TextBox22, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, atEnd.X + 2, atEnd.Y + 2, 0))
+            Assert.Equal(f.TextBox22.Text.Substring(8, 2), f.TextBox36.Text)
             f.TextBox22.SelectionStart = 1
             Raise(f.TextBox22, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
             Assert.Equal(f.TextBox22.Text.Substring(0, 2), f.TextBox36.Text)
@@ -88,6 +106,23 @@ Public Class LibraryTests
             DoubleClickOn(f.TextBox30)
             Assert.Equal(3, f.ComboBox1.SelectedIndex)
             Assert.Equal(f.TextBox30.Text, f.TextBox1.Text)
+            ' Tails that all repeat the poem: first the only 11 tail, then the only 12 tail. The
+            ' generator gives up after its rounds and shows the two couplets it has.
+            Dim ex = CType(GetField(f, "Expample"), String(,))
+            Dim n = CType(GetField(f, "Expamplen"), Integer())
+            For Each tails In New String()() {New String() {"甲乙丙丁戊东"}, New String() {"甲乙丙丁戊东", "一二三四五空", "七八九十百松"}}
+                n(11) = tails.Length : n(12) = 1 : n(16) = 1 : n(17) = 1
+                ex(12, 1) = "子丑寅卯辰中" : ex(16, 1) = "天地玄黄" : ex(17, 1) = "宇宙洪荒"
+                n(13) += 1 : ex(13, n(13)) = "宙寅荒中"
+                For i = 1 To tails.Length
+                    ex(11, i) = tails(i - 1)
+                    ex(13, n(13)) &= "地" & tails(i - 1)(2) & "黄" & tails(i - 1)(5) & "宙" & tails(i - 1)(5)
+                    ex(13, 1) &= "宇" & tails(i - 1)(3)
+                Next
+                ClickOn(f.Button49)
+                Assert.EndsWith(vbNewLine & vbNewLine & "宇宙子丑寅" & vbNewLine & "洪荒卯辰中", f.TextBox27.Text)
+                Assert.StartsWith(vbNewLine, f.TextBox30.Text)
+            Next
         End Using
     End Sub
 

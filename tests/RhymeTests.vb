@@ -19,6 +19,11 @@ Public Class RhymeTests
             Assert.StartsWith("【阳平东】", f.TextBox8.Text)
             f.TextBox5.Text = "看"
             Assert.Contains("+", f.Label7.Text)
+            f.ComboBox4.SelectedItem = "平水韵"
+            f.TextBox5.Text = ""
+            f.TextBox5.Text = "看"
+            Assert.Contains("寒", f.Label20.Text)
+            Assert.Contains("汉", f.Label20.Text)
         End Using
     End Sub
 

@@ -1,3 +1,5 @@
+Imports System.IO
+
 ''' <summary>Words and idioms: look-ups by character and shape, the idiom chain, words by part of speech.</summary>
 Public Class WordsTests
     Private Shared Function Words(ByVal t As String) As String()
@@ -75,10 +77,27 @@ Public Class WordsTests
         End Using
     End Sub
 
+    ''' <summary>2tmp.dbf's XOR (Button36_Click's keys), which both writes and reads it.</summary>
+    Private Shared Function Xor2tmp(ByVal b() As Byte) As Byte()
+        b = CType(b.Clone(), Byte())
+        For i = 0 To b.Length - 5 Step 6
+            b(i) = b(i) Xor 135 : b(i + 1) = b(i + 1) Xor 115 : b(i + 3) = b(i + 3) Xor 79 : b(i + 4) = b(i + 4) Xor 88
+        Next
+        Return b
+    End Function
+
     <Fact>
     Public Sub WordsByPartOfSpeechMatchWholeTagsAndNounsByCharacter()
         Using f = OpenForm()
-            ClickOn(f.Button36)
+            ' The word file here ends in a blank line.
+            Dim path = "C:/gartetec/2tmp.dbf"
+            Dim original = File.ReadAllBytes(path)
+            File.WriteAllBytes(path, Xor2tmp(Xor2tmp(original).Concat(New Byte() {13, 10}).ToArray()))
+            Try
+                ClickOn(f.Button36)
+            Finally
+                File.WriteAllBytes(path, original)
+            End Try
             Assert.Equal("a,形容词", f.ComboBox3.Items(1))
             f.ComboBox3.SelectedIndex = 1
             Dim tagged = CType(GetField(f, "CkCiXinS"), String())
