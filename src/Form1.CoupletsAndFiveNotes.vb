@@ -235,8 +235,8 @@ Partial Public Class Form1
         ' listed.
         If CheckBox4.Checked = True And Label20.Text <> "" Then
             U = Label20.Text
-            For i = 1 To Expamplen(j)
-                m = Expample(j, i)
+            For i = 1 To Examplen(j)
+                m = Example(j, i)
                 ' When Label26 contains "平", the couplet's last character is tested. Otherwise the
                 ' fifth is tested, which ends the first half shown below.
                 If InStr(Label26.Text, "平") >= 1 Then
@@ -251,8 +251,8 @@ Partial Public Class Form1
             Next
             N = N + 1 - 1
         Else
-            For i = 1 To Expamplen(j)
-                m = Expample(j, i)
+            For i = 1 To Examplen(j)
+                m = Example(j, i)
                 N = N + 1
                 w(N) = m
             Next
@@ -302,8 +302,8 @@ Partial Public Class Form1
         Dim U As String, Low4y As String
         If CheckBox4.Checked = True And Label20.Text <> "" Then
             U = Label20.Text
-            For i = 1 To Expamplen(j)
-                m = Expample(j, i)
+            For i = 1 To Examplen(j)
+                m = Example(j, i)
                 If InStr(Label26.Text, "平") >= 1 Then
                     Low4y = Mid(m, Len(m), 1)
                 Else
@@ -316,8 +316,8 @@ Partial Public Class Form1
                 End If
             Next
         Else
-            For i = 1 To Expamplen(j)
-                m = Expample(j, i)
+            For i = 1 To Examplen(j)
+                m = Example(j, i)
                 N = N + 1
                 w(N) = m
             Next

@@ -25,7 +25,7 @@ Partial Public Class Form1
     Private Sub read_syc()
         Dim qty, i As Integer
         Dim n As Integer
-        Dim s, foldername As String
+        Dim s, FilePath As String
         Dim Syc_b() As Byte
         Dim BX, BY, BZ, BW As Byte
 
@@ -33,8 +33,8 @@ Partial Public Class Form1
         BY = 135
         BX = 88
         BW = 79
-        foldername = "C:\gartetec\Syc.dbf"
-        Syc_b = My.Computer.FileSystem.ReadAllBytes(foldername)
+        FilePath = "C:\gartetec\Syc.dbf"
+        Syc_b = My.Computer.FileSystem.ReadAllBytes(FilePath)
         n = UBound(Syc_b)
         ' Only offsets 0, 1, 3 and 4 of each six-byte group change, and any tail shorter than five
         ' bytes stays as read.
@@ -69,25 +69,25 @@ Partial Public Class Form1
     Private Sub read_CUT1()
         Dim qty, i As Integer
         Dim n As Integer
-        Dim s, foldername As String
-        Dim Syc_b() As Byte
+        Dim s, FilePath As String
+        Dim CutK_b() As Byte
         Dim BX, BY, BZ, BW As Byte
 
         BZ = 115
         BY = 135
         BX = 88
         BW = 79
-        foldername = "C:\gartetec\cutk.dbf"
-        Syc_b = My.Computer.FileSystem.ReadAllBytes(foldername)
-        n = UBound(Syc_b)
+        FilePath = "C:\gartetec\cutk.dbf"
+        CutK_b = My.Computer.FileSystem.ReadAllBytes(FilePath)
+        n = UBound(CutK_b)
         For i = 0 To n - 4 Step 6
-            Syc_b(i) = Syc_b(i) Xor BX
-            Syc_b(i + 1) = Syc_b(i + 1) Xor BY
-            Syc_b(i + 3) = Syc_b(i + 3) Xor BW
-            Syc_b(i + 4) = Syc_b(i + 4) Xor BZ
+            CutK_b(i) = CutK_b(i) Xor BX
+            CutK_b(i + 1) = CutK_b(i + 1) Xor BY
+            CutK_b(i + 3) = CutK_b(i + 3) Xor BW
+            CutK_b(i + 4) = CutK_b(i + 4) Xor BZ
         Next i
-        My.Computer.FileSystem.WriteAllBytes("C:\gartetec\tmp.tmp", Syc_b, False)
-        Syc_b = Nothing
+        My.Computer.FileSystem.WriteAllBytes("C:\gartetec\tmp.tmp", CutK_b, False)
+        CutK_b = Nothing
         Dim objReader As New System.IO.StreamReader("C:\gartetec\tmp.tmp", System.Text.Encoding.Default)
         qty = 0
         Do While objReader.Peek() >= 0

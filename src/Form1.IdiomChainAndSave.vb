@@ -159,11 +159,11 @@ Partial Public Class Form1
         myPoint.X = 602
         myPoint.Y = 0
 
-        CloseAllFram()
+        CloseAllFrames()
 
         GroupBox7.Visible = True
         GroupBox7.Location = myPoint
-        If Expamplen(8) = 0 Then
+        If Examplen(8) = 0 Then
             ReadLIB()
         End If
 
@@ -207,13 +207,13 @@ Partial Public Class Form1
         myPoint.X = 602
         myPoint.Y = 0
 
-        CloseAllFram()
+        CloseAllFrames()
 
         GroupBox9.Visible = True
         GroupBox9.Location = myPoint
         RadioButton4.Checked = True
-        ' The library is loaded only while Expamplen(8) is still 0.
-        If Expamplen(8) = 0 Then
+        ' The library is loaded only while Examplen(8) is still 0.
+        If Examplen(8) = 0 Then
             ReadLIB()
         End If
 

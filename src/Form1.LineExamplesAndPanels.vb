@@ -43,7 +43,7 @@ Partial Public Class Form1
         Dim A4(20) As String
         CheckBox1.Checked = True
         ' The library is read on first use only, while slot 2's count is still zero.
-        If Expamplen(2) = 0 Then
+        If Examplen(2) = 0 Then
             ReadLIB()
         End If
         Dim S1, S2, S3, S3j, S4, S5, X, Y As String
@@ -56,14 +56,14 @@ Partial Public Class Form1
         ' at 0 and the list empty.
         If Opd = "诗" And Len(S4) = 5 Then
             K2 = 8
-            N = Expamplen(K2)
+            N = Examplen(K2)
         End If
         If Opd = "诗" And Len(S4) = 7 Then
             K2 = 9
-            N = Expamplen(K2)
+            N = Examplen(K2)
         End If
         For A = 1 To N
-            Cj(A) = Expample(K2, A)
+            Cj(A) = Example(K2, A)
         Next A
         K1 = 0
         t3 = ""
@@ -143,7 +143,7 @@ Partial Public Class Form1
     ''' Lists single lines for the pattern in TextBox10. The rhyme filter is optional (CheckBox1),
     ''' and the search stops unless at least one filter box is checked.
     ''' </summary>
-    Private Sub ShowSingalEXP()
+    Private Sub ShowSingleEXP()
         Dim Cj(500000) As String
         Dim TEXT7(500000) As String
         Dim TEXT8(500000) As String
@@ -165,18 +165,18 @@ Partial Public Class Form1
         ' map to slots 1 and 2.
         If Opd = "词" Then
             K2 = Len(S3j)
-            N = Expamplen(K2)
+            N = Examplen(K2)
         End If
         If Opd = "诗" And Len(S3j) = 5 Then
             K2 = 1
-            N = Expamplen(K2)
+            N = Examplen(K2)
         End If
         If Opd = "诗" And Len(S3j) = 7 Then
             K2 = 2
-            N = Expamplen(K2)
+            N = Examplen(K2)
         End If
         For A = 1 To N
-            Cj(A) = Expample(K2, A)
+            Cj(A) = Example(K2, A)
         Next A
         K1 = 0
         t3 = ""
@@ -272,7 +272,7 @@ Partial Public Class Form1
         Dim X As String
         TextBox12.Text = Trim(TextBox12.Text)
         TextBox5.Text = Mid(TextBox12.Text, 1, 1)
-        Buton9Click()
+        Button9Click()
         X = Label7.Text
         Dim T As String
         ' A "+" in the rhyme label means the character has more than one reading, so no search is
@@ -304,8 +304,8 @@ Partial Public Class Form1
         Dim Location As Point
         Location.X = 602
         Location.Y = 0
-        ' CloseAllFram hides GroupBox8 too, so it must be shown again after this call.
-        CloseAllFram()
+        ' CloseAllFrames hides GroupBox8 too, so it must be shown again after this call.
+        CloseAllFrames()
         GroupBox8.Visible = True
         GroupBox8.Location = Location
         Button20Click()
@@ -315,7 +315,7 @@ Partial Public Class Form1
     ''' Hides every panel and puts midRBox1 at (602, 0). Callers then show one panel at that same
     ''' spot.
     ''' </summary>
-    Private Sub CloseAllFram()
+    Private Sub CloseAllFrames()
         Dim Location As Point
         Location.X = 602
         Location.Y = 0
@@ -337,9 +337,9 @@ Partial Public Class Form1
         Dim Location As Point
         Location.X = 602
         Location.Y = 0
-        CloseAllFram()
+        CloseAllFrames()
         ' The idiom table is loaded only the first time, while slot 8's count is still zero.
-        If Expamplen(8) = 0 Then
+        If Examplen(8) = 0 Then
             ReadTxk()
         End If
         GroupBox3.Visible = True
@@ -351,7 +351,7 @@ Partial Public Class Form1
         Dim Location As Point
         Location.X = 602
         Location.Y = 0
-        CloseAllFram()
+        CloseAllFrames()
         GroupBox11.Visible = True
         GroupBox11.Location = Location
     End Sub
@@ -360,11 +360,11 @@ Partial Public Class Form1
         Dim Location As Point
         Location.X = 602
         Location.Y = 0
-        CloseAllFram()
+        CloseAllFrames()
         GroupBox9.Visible = True
         GroupBox9.Location = Location
         RadioButton4.Checked = True
-        If Expamplen(8) = 0 Then
+        If Examplen(8) = 0 Then
             ReadLIB()
         End If
     End Sub

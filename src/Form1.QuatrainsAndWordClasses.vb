@@ -55,7 +55,7 @@ Partial Public Class Form1
         Nop = 0
         ' The library loads lazily. ReadLIB is expected to leave a nonzero count for class 8,
         ' otherwise it reloads on every click.
-        If Expamplen(8) = 0 Then Call ReadLIB()
+        If Examplen(8) = 0 Then Call ReadLIB()
         '===============以上共用于确定主流山水诗，宜望望。 
         '主流：第13类(2),在第5类(1) 
         '不考虑韵字了，也不考虑与5相对的字
@@ -69,8 +69,8 @@ Partial Public Class Form1
         ' Class 13 is split by position into three pattern strings: entries 1 to 2174 go to Pj1,
         ' 2175 to 3011 to Pj2, and the rest to Pjf. Moving entries in the library shifts these
         ' boundaries.
-        For i = 1 To Expamplen(j)
-            qy = Expample(j, i)
+        For i = 1 To Examplen(j)
+            qy = Example(j, i)
             If i <= 2174 Then Pj1 &= qy
             If i > 2174 And i <= 3011 Then Pj2 &= qy
             If i > 3011 Then Pjf &= qy
@@ -85,8 +85,8 @@ Partial Public Class Form1
         Rh = 0
         ' Keep only class 11 phrases whose last character is in the rhyme set O. Their count Rh1
         ' bounds every later draw from W1.
-        For i = 1 To Expamplen(j)
-            qy = Expample(j, i)
+        For i = 1 To Examplen(j)
+            qy = Example(j, i)
             If InStr(O, Mid(qy, Len(qy), 1)) >= 1 Then
                 Rh += 1
                 W1(Rh) = qy
@@ -118,9 +118,9 @@ Partial Public Class Form1
             ' W2 is rebuilt each round because the repeat filter depends on the tail Py1 just
             ' drawn.
             Rh = 0
-            For i = 1 To Expamplen(j)
-                qy = Expample(j, i)
-                If Not if_Rrept(per, qy) Then
+            For i = 1 To Examplen(j)
+                qy = Example(j, i)
+                If Not if_Repeat(per, qy) Then
                     If InStr(O, Mid(qy, Len(qy), 1)) >= 1 Then
                         Rh += 1
                         W2(Rh) = qy
@@ -135,9 +135,9 @@ Partial Public Class Form1
             Nop = 0
             ' Head candidates must not repeat anything already in per, so the opening lines cannot
             ' reuse characters of the chosen tails.
-            For i = 1 To Expamplen(j)
-                qy = Expample(j, i)
-                If Not if_Rrept(per, qy) Then '当前组合里面，如果出现了这个，就返回Truh,
+            For i = 1 To Examplen(j)
+                qy = Example(j, i)
+                If Not if_Repeat(per, qy) Then '当前组合里面，如果出现了这个，就返回Truh,
                     Nop += 1
                     Abx21(Nop) = qy
                 End If
@@ -164,9 +164,9 @@ Partial Public Class Form1
                 '--------
                 j = 17
                 Nop = 0
-                For i = 1 To Expamplen(j)
-                    qy = Expample(j, i)
-                    If Not if_Rrept(per, qy) Then '当前组合里面，如果出现了这个，就返回Truh,
+                For i = 1 To Examplen(j)
+                    qy = Example(j, i)
+                    If Not if_Repeat(per, qy) Then '当前组合里面，如果出现了这个，就返回Truh,
                         Nop += 1
                         Abx22(Nop) = qy
                     End If
@@ -198,7 +198,7 @@ Partial Public Class Form1
                     qy = W1(1 + Int(Rnd() * Rh1)) '出韵句句首
                     ' At most P redraws: when every phrase repeats the poem, this try fails.
                     Rr = 0
-                    Do While if_Rrept(per, qy) And Rr < P
+                    Do While if_Repeat(per, qy) And Rr < P
                         Rr += 1
                         qy = W1(1 + Int(Rnd() * Rh1))
                     Loop
@@ -206,7 +206,7 @@ Partial Public Class Form1
                     ' p5 keeps the head of p3 and takes characters 4 to 6 of a class 11 phrase, so
                     ' it ends on a rhyme character.
                     p5 = Mid(p3, 1, 2) & Mid(qy, 4, 3)
-                    Dex = Not if_Rrept(per, qy)
+                    Dex = Not if_Repeat(per, qy)
                     If InStr(Pjf, Mid(p5, 2, 1) & Mid(p5, 5, 1)) < 1 Then Dex = False
                     ' The alternative lines must also match Pj1 on characters 1 and 3, which is
                     ' stricter than the check on the first couplet.
@@ -224,14 +224,14 @@ Partial Public Class Form1
                         R21 += 1
                         qy = W2(1 + Int(Rnd() * Rh2)) '出韵句句尾
                         Rr = 0
-                        Do While if_Rrept(per, qy) And Rr < P
+                        Do While if_Repeat(per, qy) And Rr < P
                             Rr += 1
                             qy = W2(1 + Int(Rnd() * Rh2))
                         Loop
                         ' p6 keeps the head of p1 and takes its ending from a class 12 phrase that
                         ' ends on the rhyme.
                         p6 = Mid(p1, 1, 2) & Mid(qy, 4, 3)
-                        Dex = Not if_Rrept(per, qy)
+                        Dex = Not if_Repeat(per, qy)
                         If InStr(Pjf, Mid(p6, 2, 1) & Mid(p6, 5, 1)) < 1 Then Dex = False
                         If InStr(Pj1, Mid(p6, 1, 1) & Mid(p6, 3, 1)) < 1 Then Dex = False
                         If Dex = False Then p6 = ""

@@ -295,11 +295,11 @@ Partial Public Class Form1
         Dim Wz As Point
         Wz.X = 602
         Wz.Y = 7
-        CloseAllFram()
+        CloseAllFrames()
         TabControl1.Visible = True
         TabControl1.Location = Wz
 
-        If Expamplen(8) = 0 Then
+        If Examplen(8) = 0 Then
             ReadLIB()
         End If
 

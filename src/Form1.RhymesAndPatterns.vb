@@ -14,8 +14,8 @@ Partial Public Class Form1
     Dim Opt     As String
     Dim Oppz As String '平仄选项
     Dim k As Integer
-    Dim Expample(,) As String '韵词库
-    Dim Expamplen() As Integer   '韵词库长度
+    Dim Example(,) As String '韵词库
+    Dim Examplen() As Integer   '韵词库长度
     Dim Lst1(,) As String '0词牌 1句式
     Dim hlp1() As String
     Dim Yun14() As String
@@ -53,7 +53,7 @@ Partial Public Class Form1
     Friend WithEvents Label23 As System.Windows.Forms.Label
 
    
-    Private Sub Buton9Click()
+    Private Sub Button9Click()
         Dim di As Integer, [of] As Integer, S As String, tmp1 As String, tmp2 As String, tmp3 As String
         Dim i As Integer, tmp As String, tmp0 As String, n As Integer, bh As String, bh2 As String
 
@@ -258,13 +258,13 @@ Partial Public Class Form1
     End Sub
     Private Sub ComboBox4_SelectedIndexChanged(sender As Object, e As EventArgs) '选择韵书
         Opt = ComboBox4.Text
-        Buton9Click()
+        Button9Click()
     End Sub
     Private Sub Button9_Click(sender As Object, e As EventArgs) '选择韵部
-        Buton9Click()
+        Button9Click()
     End Sub
     Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs) '修改韵脚文字
-        Buton9Click()
+        Button9Click()
     End Sub
     Private Sub Button16_Click(sender As Object, e As EventArgs) '平仄反转
         Dim ik As Integer, tmp0 As String, tmp As String, tmp1 As String, S As String
@@ -302,7 +302,7 @@ Partial Public Class Form1
         TextBox1.Text = ""
         ' Clearing Txt1_old means the next positioning is not compared with the earlier result.
         Txt1_old = ""
-        CloseAllFram()
+        CloseAllFrames()
     End Sub
     Private Sub ShowPZwords()
         Dim str1 As String, i As Integer, pz As String, tmp As String, J As Integer, str2 As String, tmp1 As String, tmp2 As String
@@ -410,10 +410,10 @@ Partial Public Class Form1
                 aline = sr.ReadLine()
                 ' Line numbers start at 1, and row 0 is left empty. Library number J+1 holds
                 ' sArray(J), so 1=S5, 2=S7, 3=C3, 4=C4, 5=C5, 7=C7, 8=Z5 and 14=C3Pw.
-                Expample(J + 1, i) = aline
+                Example(J + 1, i) = aline
             Loop
 
-            Expamplen(J + 1) = i
+            Examplen(J + 1) = i
 
             sr.Close()
             sr.Dispose()
@@ -428,12 +428,12 @@ Partial Public Class Form1
         End If
         ' TxK(4) is cut into 4-character entries taken every 5 characters. For example,
         ' "abcd,efgh" adds "abcd" and "efgh" after the C4 file lines.
-        i = Expamplen(4)
+        i = Examplen(4)
         For J = 1 To Len(TxK(4)) Step 5
             i = i + 1
-            Expample(4, i) = Mid(TxK(4), J, 4)
+            Example(4, i) = Mid(TxK(4), J, 4)
         Next J
-        Expamplen(4) = i
+        Examplen(4) = i
 
 
         If Len(TxK(3)) <= 1 Then
@@ -441,28 +441,28 @@ Partial Public Class Form1
         End If
         ' TxK(3) works the same way with 3-character entries taken every 4 characters, appended to
         ' C3.
-        i = Expamplen(3)
+        i = Examplen(3)
         For J = 1 To Len(TxK(3)) Step 4
             i = i + 1
-            Expample(3, i) = Mid(TxK(3), J, 3)
+            Example(3, i) = Mid(TxK(3), J, 3)
         Next J
-        Expamplen(3) = i
+        Examplen(3) = i
 
         ' S5 lines are appended to library 5 and S7 lines to library 7. This must run after the
         ' loop, once libraries 1 and 2 are read.
-        i = Expamplen(5)
-        For J = 1 To Expamplen(1)
+        i = Examplen(5)
+        For J = 1 To Examplen(1)
             i = i + 1
-            Expample(5, i) = Expample(1, J)
+            Example(5, i) = Example(1, J)
         Next J
-        Expamplen(5) = i
+        Examplen(5) = i
 
-        i = Expamplen(7)
-        For J = 1 To Expamplen(2)
+        i = Examplen(7)
+        For J = 1 To Examplen(2)
             i = i + 1
-            Expample(7, i) = Expample(2, J)
+            Example(7, i) = Example(2, J)
         Next J
-        Expamplen(7) = i
+        Examplen(7) = i
     End Sub
 
 
@@ -569,7 +569,7 @@ Partial Public Class Form1
         Dim tmp4 As String, tmp5 As String
         ' A count of 0 for library 8 (Z5) is taken to mean nothing is loaded yet, so ReadLIB runs
         ' at most once while Z5 has lines.
-        If Expamplen(8) = 0 Then  '第0行置空不用
+        If Examplen(8) = 0 Then  '第0行置空不用
             ReadLIB()
         End If
 
@@ -591,8 +591,8 @@ Partial Public Class Form1
         N1 = 0
         ' Library 14 is C3Pw. An entry is kept when its third character belongs to the current
         ' rhyme group.
-        For J = 1 To Expamplen(QZ)
-            tmp1 = Expample(QZ, J)
+        For J = 1 To Examplen(QZ)
+            tmp1 = Example(QZ, J)
             If InStr(sign, Mid(tmp1, 3, 1)) >= 1 Then
                 N1 = N1 + 1
                 tmp(N1) = tmp1
@@ -700,7 +700,7 @@ Partial Public Class Form1
     Private Sub Button20Click()
         Dim str2 As String
 
-        If Expamplen(8) = 0 Then  ' 第0行置空不用
+        If Examplen(8) = 0 Then  ' 第0行置空不用
             ReadLIB()
         End If
 
@@ -714,7 +714,7 @@ Partial Public Class Form1
             If str2 <> "" Then
 
                 ShowT14T16()    ''调用相关过程 显示 T14 T16
-                ShowSingalEXP()
+                ShowSingleEXP()
             End If
 
         End If

@@ -538,8 +538,8 @@ Partial Public Class Form1
         ' Any input other than one character skips the search and clears TextBox22.
         If Len(HZS) <> 1 Then GoTo 5628
 
-        For w = 1 To Expamplen(ll)
-            SH = Expample(ll, w)
+        For w = 1 To Examplen(ll)
+            SH = Example(ll, w)
             ' Only the first occurrence counts, so an entry is listed once, under its first
             ' matching position.
             i = InStr(SH, HZS)
@@ -581,13 +581,13 @@ Partial Public Class Form1
         js = 0
         If CheckBox4.Checked And Label20.Text <> "" Then
             Dim DZ As String = Label20.Text
-            ' Walks group 12 first, then group 11: with 5 and 3 entries, g = 6 reads Expample(11,
+            ' Walks group 12 first, then group 11: with 5 and 3 entries, g = 6 reads Example(11,
             ' 1).
-            For g = 1 To Expamplen(LL) + Expamplen(xh)
-                If g <= Expamplen(LL) Then
-                    SH = Expample(LL, g)
+            For g = 1 To Examplen(LL) + Examplen(xh)
+                If g <= Examplen(LL) Then
+                    SH = Example(LL, g)
                 Else
-                    SH = Expample(xh, g - Expamplen(LL))
+                    SH = Example(xh, g - Examplen(LL))
                 End If
 
                 ' With 平 in Label26, the last character is tested against Label20; otherwise the
@@ -605,11 +605,11 @@ Partial Public Class Form1
             Next
             js = js + 1 - 1
         Else
-            For g = 1 To Expamplen(LL) + Expamplen(xh)
-                If g <= Expamplen(LL) Then
-                    SH = Expample(LL, g)
+            For g = 1 To Examplen(LL) + Examplen(xh)
+                If g <= Examplen(LL) Then
+                    SH = Example(LL, g)
                 Else
-                    SH = Expample(xh, g - Expamplen(LL))
+                    SH = Example(xh, g - Examplen(LL))
                 End If
                 js = js + 1
                 SS(js) = SH
@@ -652,9 +652,9 @@ Partial Public Class Form1
     ''' than one reading.
     ''' </summary>
     Private Sub TextBox21TextChanged()
-        ' TextBox5 is set before Buton9Click runs, and Label7 is read only after it.
+        ' TextBox5 is set before Button9Click runs, and Label7 is read only after it.
         Me.TextBox5.Text = Mid(Trim(Me.TextBox21.Text), 1, 1)
-        Call Buton9Click()
+        Call Button9Click()
         Dim FZHS As String = Label7.Text : Dim wanzhen As String
         ' A "+" in Label7 marks several readings; the rhyme filter is then unchecked because no
         ' single group applies.

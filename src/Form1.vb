@@ -10,7 +10,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim i As Integer
-        ReDim Expample(17, 20000) : ReDim Expamplen(17)
+        ReDim Example(17, 20000) : ReDim Examplen(17)
         ReDim TxK(10) : ReDim Syc(1000) : ReDim CutK(20000) : ReDim Dlc_aa(10) : ReDim DzcAll(60, 1)
         ReDim CkCiXinS(20000) : ReDim CkCiXinSn(20000) : ReDim wd(100) : ReDim Txt1(100)
         ReDim hlp1(1000) : ReDim Lst1(1, 100) : ReDim Sgz(100)

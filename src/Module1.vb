@@ -70,11 +70,11 @@ Module Module1
     ''' Returns True if any character of Text2 occurs in Text1, compared case-sensitively. An empty
     ''' Text2 gives False.
     ''' </summary>
-    Function if_Rrept(ByVal Text1 As String, ByVal Text2 As String) As Boolean
+    Function if_Repeat(ByVal Text1 As String, ByVal Text2 As String) As Boolean
         Dim i As Integer
-        if_Rrept = False
+        if_Repeat = False
         For i = 1 To Len(Text2)
-            If InStr(Text1, Mid(Text2, i, 1), CompareMethod.Binary) >= 1 Then if_Rrept = True
+            If InStr(Text1, Mid(Text2, i, 1), CompareMethod.Binary) >= 1 Then if_Repeat = True
         Next i
     End Function
 

@@ -53,8 +53,8 @@ Public Class LibraryTests
             Assert.NotEmpty(ends)
             Assert.All(ends, Sub(l) Assert.Contains(l.Substring(2), f.Label20.Text))
             ' A seven-character couplet whose required character first stands in the last places of its second line.
-            Dim ex = CType(GetField(f, "Expample"), String(,))
-            Dim n = CType(GetField(f, "Expamplen"), Integer())
+            Dim ex = CType(GetField(f, "Example"), String(,))
+            Dim n = CType(GetField(f, "Examplen"), Integer())
             Dim c = Enumerable.Range(1, n(9)).Select(Function(i) ex(9, i)).First(Function(z) Len(z) = 14 AndAlso InStr(z, Mid(z, 13, 1)) = 13)
             f.TextBox5.Text = Mid(c, 14, 1)
             CType(GetField(f, "_TextBox14"), TextBox).Text = "◎◎◎◎◎◎◎"
@@ -108,8 +108,8 @@ Public Class LibraryTests
             Assert.Equal(f.TextBox30.Text, f.TextBox1.Text)
             ' Tails that all repeat the poem: first the only 11 tail, then the only 12 tail. The
             ' generator gives up after its rounds and shows the two couplets it has.
-            Dim ex = CType(GetField(f, "Expample"), String(,))
-            Dim n = CType(GetField(f, "Expamplen"), Integer())
+            Dim ex = CType(GetField(f, "Example"), String(,))
+            Dim n = CType(GetField(f, "Examplen"), Integer())
             For Each tails In New String()() {New String() {"甲乙丙丁戊东"}, New String() {"甲乙丙丁戊东", "一二三四五空", "七八九十百松"}}
                 n(11) = tails.Length : n(12) = 1 : n(16) = 1 : n(17) = 1
                 ex(12, 1) = "子丑寅卯辰中" : ex(16, 1) = "天地玄黄" : ex(17, 1) = "宇宙洪荒"
@@ -130,8 +130,8 @@ Public Class LibraryTests
     Public Sub ReadLIBAppendsWordsAndSingleLinesToTheLyricLibraries()
         Using f = OpenForm()
             CallMember(f, "ReadLIB")
-            Dim ex = CType(GetField(f, "Expample"), String(,))
-            Dim n = CType(GetField(f, "Expamplen"), Integer())
+            Dim ex = CType(GetField(f, "Example"), String(,))
+            Dim n = CType(GetField(f, "Examplen"), Integer())
             Dim txk = CType(GetField(f, "TxK"), String())
             Assert.Equal(Mid(txk(4), 1, 4), ex(4, n(4) - Len(txk(4)) \ 5 + 1))
             Assert.Equal(Mid(txk(3), 1, 3), ex(3, n(3) - Len(txk(3)) \ 4 + 1))
