@@ -164,7 +164,7 @@ Partial Public Class Form1
     End Sub
 
     Private Function Get_Words2(ByVal Text As String, ByVal MousePot As Integer) As String
-        Dim A, B, C, D, F As Integer
+        Dim B, C, D, F As Integer
         Dim Last_pot As Integer = MousePot
         Dim Start_pot, Stop_pot As Integer
         Dim Str_Text As String = Text

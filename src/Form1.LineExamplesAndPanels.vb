@@ -147,7 +147,7 @@ Partial Public Class Form1
         Dim Cj(500000) As String
         Dim TEXT7(500000) As String
         Dim TEXT8(500000) As String
-        Dim I As Integer, A As Integer, N As Integer
+        Dim A As Integer, N As Integer
         Dim L As Integer, L1 As Integer, K2 As Integer, K1 As Integer
         Dim A4(20) As String
         Label21.Visible = False

@@ -15,10 +15,10 @@ Partial Public Class Form1
 #Region "平仄音行"
 
     Private Sub Button45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim P, I, J, K As Integer
+        Dim P, K As Integer
         Dim S, C, B As String               '  行,句,汉字
         Dim Sheng() As String
-        Dim S1, S2, S3, S4, She, S5, B3, B4 As String
+        Dim S1, S2, S3, S5, B3, B4 As String
 
 
         ReDim Sheng(0 To 100)

@@ -295,7 +295,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button10_Click(sender As Object, e As EventArgs)
-        Dim tmp As String, i As Integer
+        Dim i As Integer
         For i = 0 To 30
             But(i).Visible = False
         Next i
@@ -306,7 +306,6 @@ Partial Public Class Form1
     End Sub
     Private Sub ShowPZwords()
         Dim str1 As String, i As Integer, pz As String, tmp As String, J As Integer, str2 As String, tmp1 As String, tmp2 As String
-        Dim TC As String
 
 
         For i = 0 To 30
@@ -781,7 +780,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ShowT14T16()
-        Dim tmp0 As String,  ik As Integer
 
         If ComboBox1.SelectedIndex <> -1 Then
             If RadioButton1.Checked And InStr(Lst1(0, ComboBox1.SelectedIndex), "律") >= 1 Then
