@@ -20,9 +20,7 @@ Partial Public Class Form1
         lines(2) = ""
         lines(3) = "对联的主要特点是对仗工整，平仄协调。"
         lines(4) = "《文心雕龙·丽辞》所谓[句句相衔]，[字字相丽]"
-        ' Chr(34) appends a double-quote character. A literal quote inside a VB string would have
-        ' to be written as two quotes, "". The same pattern appears at entries 149, 170 and 268.
-        lines(5) = "《史通·叙事篇》所谓[编字不只，捶句皆双，修短取均，奇偶相配" & Chr(34)
+        lines(5) = "《史通·叙事篇》所谓[编字不只，捶句皆双，修短取均，奇偶相配" & ControlChars.Quote
         lines(6) = "虽是就诗文的对偶而言，但因对联是由诗的对仗句发展而来，故这也点出了对联的特点。 "
         lines(7) = ""
         lines(8) = "一　字数与句式 "
@@ -170,7 +168,7 @@ Partial Public Class Form1
         lines(146) = "　  一、联内自对。   自对就是本句中对，又叫[边对]，即[于一句中自成对偶]。"
         lines(147) = "这种对法起源甚早。《容斋续笔》三云：[唐人诗文，或于一句中自成对偶，谓之当句对。如王勃《宴滕王 阁序》一篇皆然。"
         lines(148) = ""
-        lines(149) = "杜诗‘小院回廊春寂寂，浴凫飞鹭晚悠悠’、‘清江锦石伤心丽，嫩蕊浓花满目斑’之类．不可胜举。" & Chr(34)
+        lines(149) = "杜诗‘小院回廊春寂寂，浴凫飞鹭晚悠悠’、‘清江锦石伤心丽，嫩蕊浓花满目斑’之类．不可胜举。" & ControlChars.Quote
         lines(150) = ""
         lines(151) = "　　 自对的使用方式可分为两类：  "
         lines(152) = ""
@@ -191,7 +189,7 @@ Partial Public Class Form1
         lines(167) = ""
         lines(168) = "　　 有的对联，联内自对以后，还可以上下联彼此相对。"
         lines(169) = ""
-        lines(170) = "如解缙[墙上芦苇，头重脚轻根底浅；山间竹笋，嘴尖皮厚腹中空" & Chr(34)
+        lines(170) = "如解缙[墙上芦苇，头重脚轻根底浅；山间竹笋，嘴尖皮厚腹中空" & ControlChars.Quote
         lines(171) = "上联的[头重]与[脚轻]相对，下联的[嘴尖]与[皮厚]相对，都是自对。而[头重脚轻]与[嘴尖皮厚]又上下相对。"
         lines(172) = ""
         lines(173) = "       联内自对以后又可以上下联相对的，就显得特别工整。"
@@ -289,7 +287,7 @@ Partial Public Class Form1
         lines(265) = " [登]是为了[看]，[看]是[登]的目的。下联就是上联意思顺连而致。  "
         lines(266) = ""
         lines(267) = " "
-        lines(268) = "(四)[无情对] [对联仅对字面，而命意绝不相同者" & Chr(34)
+        lines(268) = "(四)[无情对] [对联仅对字面，而命意绝不相同者" & ControlChars.Quote
         lines(269) = "         "
         lines(270) = "    亦称为[流水联]。与通常将一句话分成两半说的[流水对]即[串对]有别。这种对联，只求上下联的平仄与对仗相合，而不管内容上有无联系。  "
         lines(271) = "　　 无情对的特点，是以借对取胜。常于一语双关。"
