@@ -249,7 +249,6 @@ Partial Public Class Form1
                     w(N) = m
                 End If
             Next
-            N = N + 1 - 1
         Else
             For i = 1 To Examplen(j)
                 m = Example(j, i)

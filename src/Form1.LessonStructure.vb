@@ -190,7 +190,7 @@ Partial Public Class Form1
         Dim allstr As String = ""
         ' The bound must equal the last filled index, 165 here. A line added at str(166) is
         ' silently left out unless the bound is raised with it.
-        For y = 1 To 165 Step 1
+        For y = 1 To 165
             ' vbNewLine is CR+LF, the break a Windows TextBox expects. Every line, including the
             ' last, gets one, so the text ends in a line break. The lines show separately only
             ' when the box is multiline.
@@ -301,7 +301,7 @@ Partial Public Class Form1
         ' Nothing as an empty string, so those slots add two empty lines after the last poem line
         ' instead of failing. Any bound up to 200 behaves the same way and only pads the end with
         ' blank lines. A line added beyond the bound is left out.
-        For y = 1 To 88 Step 1
+        For y = 1 To 88
             allstr = allstr & str(y) & vbNewLine
         Next
 

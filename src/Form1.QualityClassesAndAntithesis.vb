@@ -506,7 +506,6 @@ Partial Public Class Form1
                                 Jk = n
                             End If
                         Next
-                        Jk = Jk
                         A(Jk) = 1
                     End If
                     Ta = i

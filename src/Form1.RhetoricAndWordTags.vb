@@ -428,7 +428,7 @@ Partial Public Class Form1
         ss1 = "," & Mid(ss, 1, InStr(ss, ","))
         tt = ""
         sstr = ""
-        ds = CInt(Val(CkCiXinS(0)))
+        ds = Val(CkCiXinS(0))
         cnt = 0
 
         For i = 1 To ds

@@ -603,7 +603,6 @@ Partial Public Class Form1
                     SS(js) = SH
                 End If
             Next
-            js = js + 1 - 1
         Else
             For g = 1 To Examplen(LL) + Examplen(xh)
                 If g <= Examplen(LL) Then
