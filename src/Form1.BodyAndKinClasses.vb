@@ -16,21 +16,21 @@ Partial Public Class Form1
                "肢唾臆瞳睛肚肱脊窍腑皱腋睫脐跌胁跖脏眦髀脾肾腔脯肋胃膊屎跗溲" &
                "辫趺颅胚尿骼拇腓膈眶臀腭胛腿颏跟腧脖嗓耷肛膀踝腚颌胳腱颞骺膛" &
                "髋囟嗌睑膣脘胴臁髁骶髌颚胰奶腺"
-        Dim num As Integer = 0
+        Dim inRow As Integer = 0
         str = ""
         ' Len and Mid count UTF-16 code units, so every character here must be in the Basic
         ' Multilingual Plane. A character outside it would be split into two broken entries.
         For i = 1 To Len(str1)
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str1, i, 1)
             ' Two spaces separate entries within a row. The row break below does not remove them,
             ' so each row ends with a trailing "  ".
             str = str & word & T2PZ(word) & "  "
             ' After the fifth entry, two line breaks leave a blank line between rows. Resetting
-            ' num to zero makes the next row hold five entries again.
-            If num = 5 Then
+            ' inRow to zero makes the next row hold five entries again.
+            If inRow = 5 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         ' Each entry here is exactly two characters plus one separator character. The separator is
@@ -67,21 +67,21 @@ Partial Public Class Form1
         str2 = str2 & "骨血n胳肢n腹足n腹腔n腹面n发面n发辫n耳穴n耳背n肚皮n齿形n齿髓n"
         str2 = str2 & "齿腔n脖颈n臂腕n臂膊n鼻涕n鼻腔n鼻骨n背脊n膀臂n"
         ' Reset so the first word row holds three entries, whatever count the last character row
-        ' left in num.
-        num = 0
+        ' left in inRow.
+        inRow = 0
         ' Separates the word block from the characters. If the character count is a multiple of
         ' five, the last row already ended with a break, so two blank lines appear here.
         str = str & vbCrLf & vbCrLf
         ' Stepping by 3 lands on the first character of each entry. For "骨肉n形骸n", i = 1 gives 骨肉
         ' and i = 4 gives 形骸.
         For i = 1 To Len(str2) Step 3
-            num = num + 1
+            inRow = inRow + 1
             ' Only the two word characters are taken. The separator at i + 2 is skipped.
             word = Mid(str2, i, 2)
             str = str & word & T2PZ(word) & "  "
-            If num = 3 Then
+            If inRow = 3 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         ' Assigned once, after the whole text is built, replacing whatever list was shown before.
@@ -98,15 +98,15 @@ Partial Public Class Form1
                "肿肓瘼哮疗痹瘢瘠疟痼疣痈屁痰症痊疹疫瘤疥胖龃癫痔疽疯癣瘕癞瘃瘫" &
                "疖癃瘅痞痂疤痢踝痪娠瘌痫瘀疸臌疬瘩嚏疱痤脓瘸疡疔痣瘘癜痨痧痱" &
                "瘰瘊衄疳癌疝癔瘟疙痘"
-        Dim num As Integer = 0
+        Dim inRow As Integer = 0
         str = ""
         For i = 1 To Len(str1)
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str1, i, 1)
             str = str & word & T2PZ(word) & "  "
-            If num = 5 Then
+            If inRow = 5 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         str2 = "疮痍n瘴疠n炎瘴n瘴气n疾病n烧痕n病相n"
@@ -116,15 +116,15 @@ Partial Public Class Form1
         str2 = str2 & "癫痫n癖性n癞癣n癞痢n癞病n瘰疬n瘠瘦n瘌痢n痼癖n痨病n疳疮n疔疽n皱痕n痔瘘n痔疮n"
         str2 = str2 & "痈疽n疫疠n炎症n瘟疹n瘟病n痰喘n瘦瘠n伤痕n伤疤n脓疱n脓疮n精瘦n疾疫n疙疸n疯瘫n"
         str2 = str2 & "痘疱n痘疮n创痕n疮痂n疮疡n喘气n痹症n疤瘌n癌肿n癌瘤n"
-        num = 0
+        inRow = 0
         str = str & vbCrLf & vbCrLf
         For i = 1 To Len(str2) Step 3
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str2, i, 2)
             str = str & word & T2PZ(word) & "  "
-            If num = 3 Then
+            If inRow = 3 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         TextBox31.Text = str
@@ -140,30 +140,30 @@ Partial Public Class Form1
                "财绡珊费贝箔毡玳纨晶琪璞洋瑚绢租股瑰纬瑁钻玑缣琳绫璜珀璇瑜缟" &
                "玺璋贷璨缯绸缬琨币琮玛瑙钞琛瓷瑗帑觳呢贽缎绉珏票琦钰珲鎏玮璐" &
                "哔锞锭"
-        Dim num As Integer = 0
+        Dim inRow As Integer = 0
         str = ""
         For i = 1 To Len(str1)
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str1, i, 1)
             str = str & word & T2PZ(word) & "  "
-            If num = 5 Then
+            If inRow = 5 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         str2 = "翡翠n玛瑙n碧玉n珊瑚n金缕n金钱n珠翠n珠玉n金丹n金碧n俸钱n玉帛n玳瑁n珠玑n金银n琼瑰n金链n"
         str2 = str2 & "金环n金箔n玉环n珍珠n宝玉n金翡n禄俸n钱财n琼玉n钻石n坠珥n玛瑙n玉玺n珠璧n俸禄n银镯n金戒n"
         str2 = str2 & "异宝n碧毡n藏珠n金晶n缕金n玉珠n珍宝n珍珠n璞玉n珍宝n宝藏n宝藏n宝贝n金锭n财帛n"
         str2 = str2 & "奢表n美金n银票n玉玺n"
-        num = 0
+        inRow = 0
         str = str & vbCrLf & vbCrLf
         For i = 1 To Len(str2) Step 3
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str2, i, 2)
             str = str & word & T2PZ(word) & "  "
-            If num = 3 Then
+            If inRow = 3 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         TextBox31.Text = str
@@ -186,15 +186,15 @@ Partial Public Class Form1
                "笮阀笱橛耜铲碇鬲柜杆鍪枋囤篝觇绋桶圈钮杠杌碟耙棍爝砝椁罐篓楦" &
                "哨砭闩戳柩桎梏型皿锹杈盒箩凳夯锔箍榫踅码钎笤辊袱桌筷锨坩卣笊" &
                "卡盅屉毽鏊芯泵篼戥毪礤钫铊耠耢耧铡栓錾褡锭闸镢"
-        Dim num As Integer = 0
+        Dim inRow As Integer = 0
         str = ""
         For i = 1 To Len(str1)
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str1, i, 1)
             str = str & word & T2PZ(word) & "  "
-            If num = 5 Then
+            If inRow = 5 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         str2 = "香炉n笔砚n辘轳n砧杵n网罗n罗幕n机杼n策杖n香销n绳床n炉香n蓑笠n"
@@ -217,15 +217,15 @@ Partial Public Class Form1
         str2 = str2 & "卡尺n锯床n镜屏n环幕n棺椁n杠铃n杠杆n杆秤n钉锤n钉耙n灯罩n灯绳n"
         str2 = str2 & "阳伞n灯壳n雨具n灯标n床罩n锄把n秤钩n秤杆n箔片n表针n表尺n标杆n标尺n笔芯n笔杆n棒槌n手钳n"
         str2 = str2 & "耙犁n把柄n案秤n案板n"
-        num = 0
+        inRow = 0
         str = str & vbCrLf & vbCrLf
         For i = 1 To Len(str2) Step 3
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str2, i, 2)
             str = str & word & T2PZ(word) & "  "
-            If num = 3 Then
+            If inRow = 3 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         TextBox31.Text = str
@@ -241,15 +241,15 @@ Partial Public Class Form1
         str1 = "客家子独大女儿夫伴息把良偶孙翁弟宾蒙友兄妇侣宗弱母祖妻丈父伯" &
                "男闺朋戚叟稚辈姑寡眷族叔娃娘婿婴婆孺舅嗣侄妹孩孀姥孥甥嫂鳏姊" &
                "爷姨哥媪耄帼秭嫡耋妣妈姐娣媳爹囡婶爸妗囝嫒妯姆妮"
-        Dim num As Integer = 0
+        Dim inRow As Integer = 0
         str = ""
         For i = 1 To Len(str1)
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str1, i, 1)
             str = str & word & T2PZ(word) & "  "
-            If num = 5 Then
+            If inRow = 5 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         ' Every entry ends with a space, including the last. Removing the final one still works
@@ -264,15 +264,15 @@ Partial Public Class Form1
         str2 = str2 & "嗣子 子母 宗伯 姊妹 伯舅 家儿 家客 家郎 家族 舅甥 郎大 男大 妻嫂 爷娘 子家 宾侣 独客 独子 儿子 孩儿 "
         str2 = str2 & "女婿 甥侄 叔子 庶子 孙宾 孙儿 孙孩 孙家 宗族 子女 客家 闺女 宗祖 宗子 宗兄 子息 童叟 童男 叔舅 甥舅 "
         str2 = str2 & "娘子 母子 大嫂 "
-        num = 0
+        inRow = 0
         str = str & vbCrLf & vbCrLf
         For i = 1 To Len(str2) Step 3
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str2, i, 2)
             str = str & word & T2PZ(word) & "  "
-            If num = 3 Then
+            If inRow = 3 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         TextBox31.Text = str
@@ -296,15 +296,15 @@ Partial Public Class Form1
                "窕奋矫丑婉鄙酸捷率陋亮沓幼朴雍厉昧嚣淳潦艾敦锐劣暧帅紧勃狞孜" &
                "绰坦兢虔娜硕盲燥挺谦酷婷腴甜虐涣恳硬纯肿弛谆魁娆炽毅婀惰详伟" &
                "矮脏笃悍惘盎猖皙绷瘠俏骁狠辣婪倔懈猥妩胖疯犷姣狰癯颀獗臃矬"
-        Dim num As Integer = 0
+        Dim inRow As Integer = 0
         str = ""
         For i = 1 To Len(str1)
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str1, i, 1)
             str = str & word & T2PZ(word) & "  "
-            If num = 5 Then
+            If inRow = 5 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         str2 = "窈窕 荣枯 贵贱 散漫 浮沉 轻盈 浮荣 楚老 婀娜 袅娜 强健 沉浮 荣贵 猖狂 奇绝 哀荣 "
@@ -322,15 +322,15 @@ Partial Public Class Form1
         str2 = str2 & "柔嫩 轻软 轻柔 轻妙 轻捷 轻贱 强悍 强固 奇大 偏巧 偏枯 蛮悍 冷酷 冷峻 冷傲 老粗 懒散 狂暴 宽绰 酷虐 "
         str2 = str2 & "苦楚 精壮 精短 洁静 娇弱 娇嫩 娇丽 骄狂 骄娇 健朗 坚毅 高燥 高小 高强 高密 高峻 高大 高傲 高矮 浮浅 "
         str2 = str2 & "丰盛 丰润 短粗 秀丽 粗浅 粗蛮 粗厚 粗大 弛懈 沉毅 沉静 残虐 绷硬 卑劣 昂奋 矮小 哀婉 "
-        num = 0
+        inRow = 0
         str = str & vbCrLf & vbCrLf
         For i = 1 To Len(str2) Step 3
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str2, i, 2)
             str = str & word & T2PZ(word) & "  "
-            If num = 3 Then
+            If inRow = 3 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         TextBox31.Text = str
@@ -351,15 +351,15 @@ Partial Public Class Form1
                "丑鄙酸庸妄率淑幼朴恰脆弘狭淳慷恬尖慧磊畅佞宏暧诡紧碌狡诈狞坦" &
                "躁吝刁逊谦伪黠懦恳孱隘纯肿缪亢爆毅绸琰苛矮脏拗笃猾悍褊睦狠歹" &
                "憨宥辣倨缱婪倔肮诙挚抠昵愎韧"
-        Dim num As Integer = 0
+        Dim inRow As Integer = 0
         str = ""
         For i = 1 To Len(str1)
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str1, i, 1)
             str = str & word & T2PZ(word) & "  "
-            If num = 5 Then
+            If inRow = 5 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         str2 = "散漫 轻盈 浮荣 婀娜 袅娜 强健 荣贵 猖狂 奇绝 哀荣 "
@@ -377,15 +377,15 @@ Partial Public Class Form1
         str2 = str2 & "柔嫩 轻柔 轻妙 轻捷 轻贱 强悍 强固 奇大 偏巧 偏枯 蛮悍 冷酷 冷峻 冷傲 老粗 懒散 狂暴 宽绰 酷虐 "
         str2 = str2 & "苦楚 精壮 精短 洁静 娇弱 娇嫩 娇丽 骄狂 骄娇 健朗 坚毅 高燥 高强 高密 高峻 高大 高傲 高矮 浮浅 "
         str2 = str2 & "丰盛 丰润 短粗 粗浅 粗蛮 粗厚 弛懈 沉毅 沉静 残虐 绷硬 卑劣 昂奋 矮小 哀婉 "
-        num = 0
+        inRow = 0
         str = str & vbCrLf & vbCrLf
         For i = 1 To Len(str2) Step 3
-            num = num + 1
+            inRow = inRow + 1
             word = Mid(str2, i, 2)
             str = str & word & T2PZ(word) & "  "
-            If num = 3 Then
+            If inRow = 3 Then
                 str = str & vbCrLf & vbCrLf
-                num = 0
+                inRow = 0
             End If
         Next
         TextBox31.Text = str
