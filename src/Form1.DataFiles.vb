@@ -167,27 +167,25 @@ Partial Public Class Form1
         Dim B, C, D, F As Integer
         Dim Last_pot As Integer = MousePot
         Dim Start_pot, Stop_pot As Integer
-        Dim Str_Text As String = Text
-        Dim str1, str2 As String
+        Dim str2 As String
         Dim i As Integer
 
-        str1 = Str_Text
         ' Converts the zero-based cursor to the one-based positions InStr and Mid use.
         Last_pot += 1
-        B = InStr(Last_pot, str1, " ")
+        B = InStr(Last_pot, Text, " ")
         ' With no delimiter after the cursor, the word runs to the end of the text.
         If B = 0 Then
-            B = Len(Str_Text)
+            B = Len(Text)
         End If
 
-        C = InStr(Last_pot, str1, vbLf)
+        C = InStr(Last_pot, Text, vbLf)
         If C = 0 Then
-            C = Len(Str_Text)
+            C = Len(Text)
         End If
 
-        D = InStr(Last_pot, str1, vbCrLf)
+        D = InStr(Last_pot, Text, vbCrLf)
         If D = 0 Then
-            D = Len(Str_Text)
+            D = Len(Text)
         End If
 
 
@@ -196,7 +194,7 @@ Partial Public Class Form1
         If F > D Then F = D
         Last_pot = F
         ' F is the delimiter's own position: Trim drops a space, TrimEnd a line break.
-        str2 = Trim(Mid(Str_Text, 1, Last_pot)).TrimEnd(ControlChars.Cr, ControlChars.Lf)
+        str2 = Trim(Mid(Text, 1, Last_pot)).TrimEnd(ControlChars.Cr, ControlChars.Lf)
         Start_pot = 1
 
         For i = Len(str2) To 1 Step -1
@@ -234,10 +232,9 @@ Partial Public Class Form1
         If C > Stop_pot Then Stop_pot = C
         If D > Stop_pot Then Stop_pot = D
 
-        str1 = Mid(str2, Stop_pot)
+        Get_Words2 = Mid(str2, Stop_pot)
 
 
-        Get_Words2 = str1
 
     End Function
 

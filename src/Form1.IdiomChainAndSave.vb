@@ -221,11 +221,7 @@ Partial Public Class Form1
 
     Private Sub TextBox22_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim lvCaret As Integer = TextBox22.SelectionStart
-        Dim Str1, Str0 As String
-
-        Str0 = TextBox22.Text
-        Str1 = Get_Words2(Str0, lvCaret)
-        TextBox36.Text = Str1
+        TextBox36.Text = Get_Words2(TextBox22.Text, lvCaret)
     End Sub
 
     Private Sub TextBox22_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)

@@ -58,13 +58,11 @@ Partial Public Class Form1
 
         Dim i, i1, i2 As Integer
         Dim sP1 As String
-        Dim w0 As String = ww1
-        Dim TP As String = ""
         ' Only the first two characters are used; anything after the second is ignored. With a
         ' one-character input the second character is empty, and InStr finds an empty string in
         ' any non-empty row, so every second-character test below succeeds.
-        sP1 = Mid(w0, 1, 1)
-        Dim sP2Q As String = Mid(w0, 2, 1)
+        sP1 = Mid(ww1, 1, 1)
+        Dim sP2Q As String = Mid(ww1, 2, 1)
         Dim bl As Boolean = False
 
         i1 = 0

@@ -37,12 +37,8 @@ Module Module1
             Return 0
         End If
         Dim eg As New System.Text.UnicodeEncoding()
-        Dim buf() As Byte = New Byte(1) {}
         Dim temp() As Byte = eg.GetBytes(value)
-        Array.Copy(temp, 0, buf, 0, 1)
-        Dim c As Integer = temp(0)
-
-        Return c
+        Return temp(0)
     End Function
     ''' <summary>
     ''' Counts a character as one byte when Asc gives 0 to 255, and as two otherwise. The result
