@@ -37,7 +37,6 @@ Partial Public Class Form1
         ' Index 0 is unused, so a library slot may hold at most 300000 entries.
         Dim Cj(300000) As String
         Dim TEXT7(300000) As String
-        Dim TEXT8(300000) As String
         Dim I As Integer, A As Integer, N As Integer
         Dim L As Integer, L1 As Integer, K2 As Integer, K1 As Integer
         Dim A4(20) As String
@@ -146,7 +145,6 @@ Partial Public Class Form1
     Private Sub ShowSingleEXP()
         Dim Cj(500000) As String
         Dim TEXT7(500000) As String
-        Dim TEXT8(500000) As String
         Dim A As Integer, N As Integer
         Dim L As Integer, L1 As Integer, K2 As Integer, K1 As Integer
         Dim A4(20) As String

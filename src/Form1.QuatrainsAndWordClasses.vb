@@ -19,14 +19,10 @@ Partial Public Class Form1
 
 
     Private Sub Button49_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim AbX(1, 20000) As String, Abx2(1, 20000) As String, Ok_s(400) As String
-        Dim W1(20000) As String, W2(20000) As String, W1f(1, 400) As String, W2f(1, 400) As String
+        Dim W1(20000) As String, W2(20000) As String
         Dim per As String
         Dim Nop As Integer, P As Integer, O As String
-        Dim Xs_1(1, 400) As String
         Dim i, j, Rh, Rh1, Rh2 As Integer, s As String
-        Dim Yst(4, 5) As String
-        Dim XsAll(400, 4000) As String
         Dim Dex As Boolean
         Dim Rddpz As Integer
         Dim qy, Py1, Py2, Pq As String

@@ -366,7 +366,7 @@ Partial Public Class Form1
     Private Sub ReadLIB()
         Dim FilePath As String, tmp As String, i As Integer, J As Integer
         Dim aline As String
-        Dim sArray() As String, mybj(17) As String
+        Dim sArray() As String
         Dim stmp As String, lent As Integer
         Dim bj0 As Byte, bj1 As Byte, bj3 As Byte, bj4 As Byte
 
@@ -560,8 +560,8 @@ Partial Public Class Form1
         Dim J As Integer
         Dim QZ As Integer, sign As String
         Dim i As Integer, tmp1 As String, tmp2 As String, str2 As String
-        Dim tmp(300000) As String, sdl_p(30000) As String, digz(30000) As String, dl2(30000) As String
-        Dim sarray3(400, 4000) As String, Sly(18, 100) As String, sarray5(2, 4000) As Integer
+        Dim tmp(300000) As String, dl2(30000) As String
+        Dim sarray3(400, 4000) As String, sarray5(2, 4000) As Integer
         Dim N1 As Integer, M1 As Integer, L1 As Integer, str33 As String, M As Integer
 
         Dim i2 As Integer, i3 As Integer, tmp3 As String
